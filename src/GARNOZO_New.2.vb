@@ -168,7 +168,7 @@ Partial Public Class GARNOZO_New
     ''' <summary>
     ''' Used as index 0 of both link tables, the link for the empty slot.
     ''' </summary>
-    Dim LorvivikLink As String = "http://www.gem-instruments.example"
+    Friend LorvivikLink As String = "http://www.gem-instruments.example"
     Dim ProdLinkPDMTA As String = "http://www.gem-instruments.example/PDMT-A.html"
     Dim ProdLinkPDMTC As String = "http://www.gem-instruments.example/PDMT-C.html"
     Dim ProdLinkPMT As String = "http://www.gem-instruments.example/PMT.html"

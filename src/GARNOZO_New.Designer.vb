@@ -775,6 +775,7 @@ Partial Class GARNOZO_New
         Me.cboSshape.Name = "cboSshape"
         Me.cboSshape.Size = New System.Drawing.Size(145, 21)
         Me.cboSshape.TabIndex = 0
+        Me.cboSshape.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cboSshape.Text = "Round"
         '
         'lblSweight
@@ -914,6 +915,7 @@ Partial Class GARNOZO_New
         Me.cboGem.Name = "cboGem"
         Me.cboGem.Size = New System.Drawing.Size(145, 21)
         Me.cboGem.TabIndex = 12
+        Me.cboGem.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cboGem.Text = "Actinolite"
         '
         'Label5
@@ -957,6 +959,7 @@ Partial Class GARNOZO_New
         Me.cboShape.Name = "cboShape"
         Me.cboShape.Size = New System.Drawing.Size(145, 21)
         Me.cboShape.TabIndex = 13
+        Me.cboShape.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cboShape.Text = "Cushion"
         '
         'txtUsd
