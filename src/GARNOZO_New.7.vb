@@ -141,7 +141,7 @@ Partial Public Class GARNOZO_New
 
             ' A reading above 3000 (30.00) leaves the previous display in place.
             If correction_digit > 3000 Then Exit Sub
-            lblDisplay.Text = int_digit & decimalSeparator & tenth_digit & hundredth_digit
+            lblDisplay.Text = If(correction_digit < 0 And int_digit = 0, "-", "") & int_digit & decimalSeparator & tenth_digit & hundredth_digit
             lblDisplay.Show()
 
         Catch ex As Exception

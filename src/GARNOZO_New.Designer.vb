@@ -1475,6 +1475,7 @@ Partial Class GARNOZO_New
         Me.grdprint.Location = New System.Drawing.Point(-2, 109)
         Me.grdprint.Name = "grdprint"
         Me.grdprint.ReadOnly = True
+        Me.grdprint.AllowUserToAddRows = False
         Me.grdprint.Size = New System.Drawing.Size(595, 365)
         Me.grdprint.TabIndex = 148
         '

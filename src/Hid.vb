@@ -36,7 +36,7 @@ Friend Class Hid
     Public Class InputReport
         Public Sub Read(ByVal readHandle As Integer, ByVal hidHandle As Integer, ByVal writeHandle As Integer, ByRef myDeviceDetected As Boolean, ByRef readBuffer() As Byte, ByRef success As Boolean)
             Dim overlapped As New OVERLAPPED
-            overlapped.hEvent = CreateEvent(IntPtr.Zero, False, False, Nothing)
+            overlapped.hEvent = CreateEvent(IntPtr.Zero, False, False, IntPtr.Zero)
             Dim nativeOverlapped As IntPtr = Marshal.AllocHGlobal(Marshal.SizeOf(overlapped))
             Marshal.StructureToPtr(overlapped, nativeOverlapped, False)
             Dim nativeBuffer As IntPtr = Marshal.AllocHGlobal(readBuffer.Length)
