@@ -463,7 +463,7 @@ Partial Public Class GARNOZO_New
         ModuleConnect.Connect()
         clearGrid()
         ds.Tables.Clear()
-        dtgSQL.DataSource = ds.Tables
+        dtgSQL.DataSource = Nothing
         ' These bindings are cleared first because adding a second binding to the same "text"
         ' property throws. Without this, a second click on this button would fail.
         txtSG.DataBindings.Clear()

@@ -504,7 +504,7 @@ Partial Public Class GARNOZO_New
                 ' Dropping the tables, not only their rows, lets "MyQuery" be rebuilt from this
                 ' query's columns alone.
                 ds.Tables.Clear()
-                dtgShow.DataSource = ds.Tables
+                dtgShow.DataSource = Nothing
                 Try
                     Dim strSQL$
                     If cboSshape.SelectedIndex = 6 Then

@@ -178,7 +178,7 @@ Partial Public Class GARNOZO_New
             Connect()
             clearGrid()
             ds.Tables.Clear()
-            Me.dtgSQL.DataSource = ds.Tables
+            Me.dtgSQL.DataSource = Nothing
             txtSG.DataBindings.Clear()
             txtRI.DataBindings.Clear()
             txtHardness.DataBindings.Clear()
@@ -221,7 +221,7 @@ Partial Public Class GARNOZO_New
             ds.Tables.Clear()
             cboName.DataBindings.Clear()
             txtSearch.DataBindings.Clear()
-            Me.dtgSQL.DataSource = ds.Tables
+            Me.dtgSQL.DataSource = Nothing
             Select Case cboSearch.SelectedIndex
                 Case 0
                     Connect()
@@ -424,7 +424,7 @@ Partial Public Class GARNOZO_New
         dt = ds.Tables("Myquery")
         bs.DataSource = dt
         Me.Bn.BindingSource = bs
-        dtgSQL.DataSource = ds.Tables
+        dtgSQL.DataSource = Nothing
         cboName.DataBindings.Clear()
         txtSG.DataBindings.Clear()
         txtRI.DataBindings.Clear()

@@ -464,7 +464,7 @@ Partial Public Class GARNOZO_New
             ' Clear old datagrid results
             clearGrid()
             ds.Tables.Clear()
-            dtgSQL.DataSource = ds.Tables
+            dtgSQL.DataSource = Nothing
             txtSG.DataBindings.Clear()
             txtRI.DataBindings.Clear()
             txtHardness.DataBindings.Clear()
