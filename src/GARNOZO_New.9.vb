@@ -34,10 +34,9 @@ Partial Public Class GARNOZO_New
                     ds.Tables.Add()
 
                     For i As Integer = 0 To (grdprint.ColumnCount - 1) Step 1
-                        ' DataTable columns are named from the header text. Two identical headers
-                        ' throw a duplicate-name exception, which reaches the "Excel installed"
-                        ' message below.
-                        ds.Tables(0).Columns.Add(grdprint.Columns(i).HeaderText)
+                        ' DataTable columns are named after the report's columns (stoneid, length
+                        ' and the rest), the names Open and the inserts read the workbook by.
+                        ds.Tables(0).Columns.Add(grdprint.Columns(i).DataPropertyName)
                     Next
 
                     For i As Integer = 0 To (grdprint.RowCount - 1) Step 1
@@ -61,6 +60,7 @@ Partial Public Class GARNOZO_New
                     excelApp = New Excel.ApplicationClass
                     workbooks = excelApp.Workbooks.Add(oMissing)
                     sheet = workbooks.Sheets("sheet1")
+                    sheet.Name = "customerusb"
 
                     ' Excel cells are 1-based. Headers fill row 1, and data starts in row 2, so 10
                     ' columns and 3 rows fill A1:J4.

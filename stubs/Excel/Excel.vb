@@ -1,7 +1,7 @@
 ' Stand-in for Microsoft.Office.Interop.Excel: Excel and COM can't be had here. It holds only the
 ' members the program calls, keeps the cells in a ClosedXML workbook and writes a real .xlsx file.
 ' Showing the application (Visible = True) saves the workbook to a temporary file and opens that
-' with the desktop's handler, as Excel would show it.
+' with the desktop's handler (xdg-open), as Excel would show it.
 Imports System.IO
 Imports ClosedXML.Excel
 
@@ -44,7 +44,7 @@ Namespace Microsoft.Office.Interop.Excel
                 If value AndAlso MyWorkbooks.Active IsNot Nothing Then
                     Dim shown As String = Path.Combine(Path.GetTempPath(), "Book" & Now.ToString("yyyyMMddHHmmssfff") & ".xlsx")
                     MyWorkbooks.Active.SaveAs(shown)
-                    Process.Start(shown)
+                    Process.Start(New ProcessStartInfo("xdg-open", """" & shown & """") With {.UseShellExecute = False})
                 End If
             End Set
         End Property

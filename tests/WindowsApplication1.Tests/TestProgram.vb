@@ -11,7 +11,7 @@ Imports System.Threading
 ''' </summary>
 Friend Module TestProgram
     Private ReadOnly Work As New BlockingCollection(Of Action)
-    Friend ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), "garnozo-tests-" & Process.GetCurrentProcess().Id)
+    Friend ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), "garnozo-tests-" & Guid.NewGuid().ToString("N"))
     Friend ReadOnly GaugeFile As String = Path.Combine(Folder, "gauge-reading.txt")
     Friend ReadOnly LauncherLog As String = If(Environment.GetEnvironmentVariable("LAUNCHER_LOG"), "/tmp/launcher.log")
     Private ReadOnly UiThread As Thread = StartUiThread()
