@@ -11,7 +11,6 @@ Public Class StartTests
                  create("OnCreateSplashScreen")
                  Assert.IsType(Of frmStartup)(application.SplashScreen)
                  Using dialogs As New Dialogs()
-                     Global.WindowsApplication1.My.MyProject.Forms.GARNOZO_New = Nothing
                      Dim window As GARNOZO_New = MainWindow()
                      create("OnCreateMainForm")
                      Assert.Same(window, GetType(Global.WindowsApplication1.My.MyApplication).GetProperty("MainForm", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(application))

@@ -31,12 +31,13 @@ Friend Module TestProgram
         Return ui
     End Function
 
-    ''' <summary>Runs body on the UI thread and rethrows what it throws.</summary>
+    ''' <summary>Runs body on the UI thread, with a main window of its own, and rethrows what it throws.</summary>
     Friend Sub OnUi(body As Action)
         Dim failure As Exception = Nothing
         Using finished As New ManualResetEventSlim()
             Work.Add(Sub()
                          Try
+                             Global.WindowsApplication1.My.MyProject.Forms.GARNOZO_New = Nothing
                              body()
                          Catch ex As Exception
                              failure = ex
@@ -54,12 +55,13 @@ Friend Module TestProgram
     ''' loaded, over fresh copies of the databases.
     ''' </summary>
     Friend Function MainWindow() As GARNOZO_New
-        If Global.WindowsApplication1.My.MyProject.Forms.m_GARNOZO_New Is Nothing OrElse Global.WindowsApplication1.My.MyProject.Forms.GARNOZO_New.IsDisposed Then
+        If Global.WindowsApplication1.My.MyProject.Forms.m_GARNOZO_New Is Nothing Then
+            Dim databases As String = Directory.CreateDirectory(Path.Combine(Folder, Guid.NewGuid().ToString("N"))).FullName
             For Each database As String In {"gemstone.mdb", "customer.mdb"}
-                File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, database), Path.Combine(Folder, database), True)
+                File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, database), Path.Combine(databases, database))
             Next
-            ModuleConnect.Opfilesgemstone = Path.Combine(Folder, "gemstone.mdb")
-            ModuleConnect.Opfilescustomer = Path.Combine(Folder, "customer.mdb")
+            ModuleConnect.Opfilesgemstone = Path.Combine(databases, "gemstone.mdb")
+            ModuleConnect.Opfilescustomer = Path.Combine(databases, "customer.mdb")
             ModuleConnect.Opfiles = ModuleConnect.Opfilescustomer
             Global.WindowsApplication1.My.MyProject.Forms.GARNOZO_New.Show()
             Pump(100)
