@@ -1661,7 +1661,7 @@ Partial Class GARNOZO_New
         Me.lblDisplay.ForeColor = System.Drawing.Color.Black
         Me.lblDisplay.Location = New System.Drawing.Point(8, 11)
         Me.lblDisplay.Name = "lblDisplay"
-        Me.lblDisplay.Size = New System.Drawing.Size(127, 42)
+        Me.lblDisplay.Size = New System.Drawing.Size(127, 48)
         Me.lblDisplay.TabIndex = 65
         Me.lblDisplay.Text = "0.00"
         Me.lblDisplay.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -1975,7 +1975,7 @@ Partial Class GARNOZO_New
         Me.btnTutorial.FlatAppearance.BorderSize = 0
         Me.btnTutorial.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.btnTutorial.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.0!)
-        Me.btnTutorial.ForeColor = System.Drawing.Color.Transparent
+        Me.btnTutorial.ForeColor = System.Drawing.Color.White
         Me.btnTutorial.Location = New System.Drawing.Point(554, 3)
         Me.btnTutorial.Margin = New System.Windows.Forms.Padding(0)
         Me.btnTutorial.Name = "btnTutorial"
@@ -2010,7 +2010,7 @@ Partial Class GARNOZO_New
         Me.btnContactUs.FlatAppearance.BorderSize = 0
         Me.btnContactUs.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.btnContactUs.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.0!)
-        Me.btnContactUs.ForeColor = System.Drawing.Color.Transparent
+        Me.btnContactUs.ForeColor = System.Drawing.Color.White
         Me.btnContactUs.Location = New System.Drawing.Point(633, 3)
         Me.btnContactUs.Margin = New System.Windows.Forms.Padding(0)
         Me.btnContactUs.Name = "btnContactUs"
@@ -2026,7 +2026,7 @@ Partial Class GARNOZO_New
         Me.btnReports.FlatAppearance.BorderSize = 0
         Me.btnReports.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.btnReports.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.0!)
-        Me.btnReports.ForeColor = System.Drawing.Color.Transparent
+        Me.btnReports.ForeColor = System.Drawing.Color.White
         Me.btnReports.Location = New System.Drawing.Point(493, 3)
         Me.btnReports.Margin = New System.Windows.Forms.Padding(0)
         Me.btnReports.Name = "btnReports"
@@ -2042,7 +2042,7 @@ Partial Class GARNOZO_New
         Me.btnDictonay.FlatAppearance.BorderSize = 0
         Me.btnDictonay.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.btnDictonay.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.0!)
-        Me.btnDictonay.ForeColor = System.Drawing.Color.Transparent
+        Me.btnDictonay.ForeColor = System.Drawing.Color.White
         Me.btnDictonay.Location = New System.Drawing.Point(412, 3)
         Me.btnDictonay.Margin = New System.Windows.Forms.Padding(0)
         Me.btnDictonay.Name = "btnDictonay"
@@ -2058,7 +2058,7 @@ Partial Class GARNOZO_New
         Me.btnGemstoneEstimator.FlatAppearance.BorderSize = 0
         Me.btnGemstoneEstimator.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.btnGemstoneEstimator.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.0!)
-        Me.btnGemstoneEstimator.ForeColor = System.Drawing.Color.Transparent
+        Me.btnGemstoneEstimator.ForeColor = System.Drawing.Color.White
         Me.btnGemstoneEstimator.Location = New System.Drawing.Point(267, 3)
         Me.btnGemstoneEstimator.Margin = New System.Windows.Forms.Padding(0)
         Me.btnGemstoneEstimator.Name = "btnGemstoneEstimator"
