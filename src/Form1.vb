@@ -18,7 +18,9 @@ Public Class Form1
         InitializeComponent()
     End Sub
 
+    ' The preview may leave its own print controller on the document, so Print sets the printer's.
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
+        PrintDocument1.PrintController = New StandardPrintController()
         PrintDocument1.Print()
     End Sub
 
@@ -30,20 +32,23 @@ Public Class Form1
         Dim grid As DataGridView = GARNOZO_New.grdprint
         Dim area As Rectangle = e.MarginBounds
         Dim y As Single = area.Top
+        ' Text is drawn at points: Mono's printer graphics draw nothing in a layout rectangle, and
+        ' take a unit for a point where it should be 1/100 inch.
+        If Environment.OSVersion.Platform = PlatformID.Unix AndAlso e.Graphics.DpiX > 96 Then e.Graphics.ScaleTransform(0.72F, 0.72F)
         Using headingFont As New Font("Arial", 16, FontStyle.Bold), boldFont As New Font("Arial", 8, FontStyle.Bold), textFont As New Font("Arial", 8)
-            Dim centre As New StringFormat With {.Alignment = StringAlignment.Center}
-            e.Graphics.DrawString(GARNOZO_New.txtheading.Text, headingFont, Brushes.Black, New RectangleF(area.Left, y, area.Width, headingFont.Height), centre)
-            y += headingFont.Height * 2
+            Dim heading As String = GARNOZO_New.txtheading.Text
+            e.Graphics.DrawString(heading, headingFont, Brushes.Black, area.Left + (area.Width - e.Graphics.MeasureString(heading, headingFont).Width) / 2, y)
+            y += headingFont.GetHeight(e.Graphics) * 2
             Dim columnWidth As Single = area.Width / Math.Max(grid.ColumnCount, 1)
             For column As Integer = 0 To grid.ColumnCount - 1
-                e.Graphics.DrawString(grid.Columns(column).HeaderText, boldFont, Brushes.Black, New RectangleF(area.Left + column * columnWidth, y, columnWidth, boldFont.Height))
+                e.Graphics.DrawString(grid.Columns(column).HeaderText, boldFont, Brushes.Black, area.Left + column * columnWidth, y)
             Next
-            y += boldFont.Height * 1.5F
-            Do While NextRow < grid.RowCount AndAlso y + textFont.Height <= area.Bottom
+            y += boldFont.GetHeight(e.Graphics) * 1.5F
+            Do While NextRow < grid.RowCount AndAlso y + textFont.GetHeight(e.Graphics) <= area.Bottom
                 For column As Integer = 0 To grid.ColumnCount - 1
-                    e.Graphics.DrawString(Convert.ToString(grid.Rows(NextRow).Cells(column).Value), textFont, Brushes.Black, New RectangleF(area.Left + column * columnWidth, y, columnWidth, textFont.Height))
+                    e.Graphics.DrawString(Convert.ToString(grid.Rows(NextRow).Cells(column).Value), textFont, Brushes.Black, area.Left + column * columnWidth, y)
                 Next
-                y += textFont.Height * 1.2F
+                y += textFont.GetHeight(e.Graphics) * 1.2F
                 NextRow += 1
             Loop
         End Using

@@ -64,10 +64,10 @@ Public Class WindowsTests
                      window.PrintToolStripButton1.PerformClick()
                      Dim page As Form1 = Global.WindowsApplication1.My.MyProject.Forms.Form1
                      Assert.True(page.Visible)
-                     Dim printed As New PreviewPrintController()
-                     page.PrintDocument1.PrintController = printed
-                     page.btnPrint.PerformClick()
-                     Dim pages() As PreviewPageInfo = printed.GetPreviewPageInfo()
+                     Dim previewed As New PreviewPrintController()
+                     page.PrintDocument1.PrintController = previewed
+                     page.PrintDocument1.Print()
+                     Dim pages() As PreviewPageInfo = previewed.GetPreviewPageInfo()
                      Assert.Single(pages)
                      ' The heading and the row are drawn in black on the white page.
                      Using image As New Bitmap(pages(0).Image)
@@ -77,6 +77,15 @@ Public Class WindowsTests
                          Assert.True(inked(CInt(160 * scale), CInt(180 * scale)))
                          Assert.False(inked(CInt(200 * scale), CInt(400 * scale)))
                      End Using
+                     ' Print sends the page to the default printer, cups-pdf here, which writes a PDF.
+                     Dim output As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+                     Dim before As Integer = If(Directory.Exists(output), Directory.GetFiles(output).Length, 0)
+                     page.btnPrint.PerformClick()
+                     Dim until As Date = Now.AddSeconds(20)
+                     Do While (Not Directory.Exists(output) OrElse Directory.GetFiles(output).Length = before) AndAlso Now < until
+                         Pump(100)
+                     Loop
+                     Assert.Equal(before + 1, Directory.GetFiles(output).Length)
                      page.Close()
                  End Using
              End Sub)
