@@ -92,13 +92,16 @@ Public Class GemstoneEstimatorTests
                      ' 1.00 ct, Round 6.50 by 3.90: 3.50 by the diamond factor, 3.18 by the others.
                      Dim window As GARNOZO_New = GemstoneEstimator(6, "1.00", {"", "6.50", "3.90"})
                      Assert.Equal("3.18-3.5", window.txtCweight.Text)
-                     Dim names As List(Of String) = window.dtgShow.Rows.Cast(Of DataGridViewRow).Select(Function(row) CStr(row.Cells(0).Value)).ToList()
+                     Dim names As List(Of String) = window.dtgShow.Rows.Cast(Of DataGridViewRow).Where(Function(row) Not row.IsNewRow).Select(Function(row) CStr(row.Cells(0).Value)).ToList()
                      Assert.Contains("Diamond", names)
                      Assert.Contains("Apatite", names)
                      Assert.DoesNotContain("Moissanite", names)
                      Assert.DoesNotContain("Ruby", names)
                      Assert.Equal("S.G. Average", window.dtgShow.Columns(1).HeaderText)
-                     Assert.Empty(dialogs.Messages)
+                     ' Record puts the stone in the report under the names of the gems found.
+                     window.btnDownload.PerformClick()
+                     Assert.Equal({"Successfully recorded into report!"}, dialogs.Messages)
+                     Assert.Equal("1 " & String.Join("; ", names) & " Round   6.50   3.90 1.00", ReportTests.Stones(window).Single())
                  End Using
              End Sub)
     End Sub
