@@ -1,5 +1,3 @@
-Option Compare Text
-
 Partial Public Class GARNOZO1
     Inherits System.Windows.Forms.Form
 

@@ -1,6 +1,3 @@
-Option Strict On
-Option Explicit On
-
 Namespace My
 
     ' The application's start: GARNOZO_New is the main window, frmStartup the splash screen shown
