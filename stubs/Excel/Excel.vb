@@ -15,7 +15,6 @@ Namespace Microsoft.Office.Interop.Excel
 
     Public Class Application
         Private ReadOnly MyWorkbooks As New Workbooks()
-        Private MyVisible As Boolean
 
         Public ReadOnly Property Workbooks As Workbooks
             Get
@@ -35,12 +34,8 @@ Namespace Microsoft.Office.Interop.Excel
             End Get
         End Property
 
-        Public Property Visible As Boolean
-            Get
-                Return MyVisible
-            End Get
+        Public WriteOnly Property Visible As Boolean
             Set(value As Boolean)
-                MyVisible = value
                 If value AndAlso MyWorkbooks.Active IsNot Nothing Then
                     Dim shown As String = Path.Combine(Path.GetTempPath(), "Book" & Now.ToString("yyyyMMddHHmmssfff") & ".xlsx")
                     MyWorkbooks.Active.SaveAs(shown)
@@ -50,7 +45,6 @@ Namespace Microsoft.Office.Interop.Excel
         End Property
 
         Public Sub Quit()
-            MyVisible = False
         End Sub
     End Class
 
@@ -122,10 +116,7 @@ Namespace Microsoft.Office.Interop.Excel
             Me.Sheet = sheet
         End Sub
 
-        Public Property Name As String
-            Get
-                Return Sheet.Name
-            End Get
+        Public WriteOnly Property Name As String
             Set(value As String)
                 Sheet.Name = value
             End Set
@@ -175,10 +166,7 @@ Namespace Microsoft.Office.Interop.Excel
         End Property
 
         ' As in Excel, text that reads as a number is kept as that number.
-        Public Property Value As Object
-            Get
-                Return Cells.FirstCell().Value
-            End Get
+        Public WriteOnly Property Value As Object
             Set(value As Object)
                 Dim number As Double
                 If TypeOf value Is String AndAlso Double.TryParse(CStr(value), Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture, number) Then value = number
@@ -187,19 +175,13 @@ Namespace Microsoft.Office.Interop.Excel
         End Property
 
         ' 3 centres the text; any other value leaves the general alignment.
-        Public Property HorizontalAlignment As Object
-            Get
-                Return If(Cells.Style.Alignment.Horizontal = XLAlignmentHorizontalValues.Center, 3, 1)
-            End Get
+        Public WriteOnly Property HorizontalAlignment As Object
             Set(value As Object)
                 Cells.Style.Alignment.Horizontal = If(CInt(value) = 3, XLAlignmentHorizontalValues.Center, XLAlignmentHorizontalValues.General)
             End Set
         End Property
 
-        Public Property MergeCells As Object
-            Get
-                Return Cells.IsMerged()
-            End Get
+        Public WriteOnly Property MergeCells As Object
             Set(value As Object)
                 If CBool(value) Then Cells.Merge() Else Cells.Unmerge()
             End Set
@@ -234,19 +216,13 @@ Namespace Microsoft.Office.Interop.Excel
             Me.Style = style
         End Sub
 
-        Public Property Size As Object
-            Get
-                Return Style.FontSize
-            End Get
+        Public WriteOnly Property Size As Object
             Set(value As Object)
                 Style.FontSize = CDbl(value)
             End Set
         End Property
 
-        Public Property Bold As Object
-            Get
-                Return Style.Bold
-            End Get
+        Public WriteOnly Property Bold As Object
             Set(value As Object)
                 Style.Bold = CBool(value)
             End Set
@@ -261,10 +237,7 @@ Namespace Microsoft.Office.Interop.Excel
         End Sub
 
         ' 1 is a continuous line round every cell of the range.
-        Public Property LineStyle As Object
-            Get
-                Return If(Cells.Style.Border.TopBorder = XLBorderStyleValues.Thin, 1, 0)
-            End Get
+        Public WriteOnly Property LineStyle As Object
             Set(value As Object)
                 Dim line As XLBorderStyleValues = If(CInt(value) = 1, XLBorderStyleValues.Thin, XLBorderStyleValues.None)
                 Cells.Style.Border.OutsideBorder = line
