@@ -108,13 +108,18 @@ Namespace Global.System.Data.OleDb
         End Sub
 
         Private Sub Run(sql As String, Optional values As List(Of Object) = Nothing)
-            Using command As New SqliteCommand(sql, Database)
-                For Each value As Object In If(values, New List(Of Object))
-                    command.Parameters.Add(New SqliteParameter() With {.Value = value})
-                Next
-                command.ExecuteNonQuery()
+            Using statement As SqliteCommand = Command(sql, If(values, New List(Of Object)))
+                statement.ExecuteNonQuery()
             End Using
         End Sub
+
+        ' The SQL with its positional ? parameters bound in order.
+        Friend Function Command(sql As String, values As List(Of Object)) As SqliteCommand
+            Command = New SqliteCommand(sql, Database)
+            For Each value As Object In values
+                Command.Parameters.Add(New SqliteParameter() With {.Value = value})
+            Next
+        End Function
     End Class
 
     Public Class OleDbParameterCollection
@@ -154,10 +159,7 @@ Namespace Global.System.Data.OleDb
             Dim opened As Boolean = connection.State = ConnectionState.Closed
             If opened Then connection.Open()
             Try
-                Using command As New SqliteCommand(SelectCommand.CommandText, connection.Database)
-                    For Each value As Object In SelectCommand.Parameters.Values
-                        command.Parameters.Add(New SqliteParameter() With {.Value = value})
-                    Next
+                Using command As SqliteCommand = connection.Command(SelectCommand.CommandText, SelectCommand.Parameters.Values)
                     Fill = New SqliteDataAdapter(command).Fill(dataSet, srcTable)
                 End Using
                 If connection.Workbook IsNot Nothing AndAlso Not SelectCommand.CommandText.TrimStart().StartsWith("select", StringComparison.OrdinalIgnoreCase) Then connection.SaveWorkbook()
