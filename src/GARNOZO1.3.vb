@@ -132,7 +132,7 @@ Partial Public Class GARNOZO1
                             End If
 
                         Case 7
-                            If txtSize2.Text = "" Or txtSize3.Text = "" Or txtUsd.Text = "" Then
+                            If txtSize1.Text = "" Or txtSize2.Text = "" Or txtSize3.Text = "" Or txtUsd.Text = "" Then
                                 MessageBox.Show("Please insert all value", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                                 CalClick_Fn()
                                 Exit Sub

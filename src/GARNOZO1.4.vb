@@ -28,9 +28,9 @@ Partial Public Class GARNOZO1
             NewToolStripButton1_Click(sender, e)
 
             ' StartDownload leaves this text when its polling loop got no matching count reply.
-            ' The handler then runs again and sends the count request anew.
+            ' The count request is then sent anew, once.
             If lblConnectusb.Text = "Device not found !!" Then
-                btnDownload_Click(sender, e)
+                StartDownload()
             End If
         Catch ex As Exception
             MsgBox("Download Fail.", MsgBoxStyle.Exclamation)
@@ -93,8 +93,8 @@ Partial Public Class GARNOZO1
             ReceiveDataCarat = ReceiveData - ReceiveDataOffset
 
             ' Values are hundredths of a carat. Example: 1234 gives 12, 3 and 4, shown as "12.34".
-            ' The two fraction digits come from the absolute value, so only the whole part carries
-            ' a minus sign.
+            ' The two fraction digits come from the absolute value, so the minus sign goes before
+            ' the whole part, which alone would lose it between -1 and 0.
             ReceiveDataCaratHundred = CInt(Fix(ReceiveDataCarat / 100))
             ReceiveDataCaratOneTenth = CInt(Fix((Math.Abs(ReceiveDataCarat) Mod 100) / 10))
             ReceiveDataCaratOneHundredth = CInt(Fix(Math.Abs(ReceiveDataCarat) Mod 100 Mod 10))
@@ -102,7 +102,7 @@ Partial Public Class GARNOZO1
             ' Above 3000, that is 30.00 ct, the label keeps its previous text.
             If ReceiveDataCarat > 3000 Then Exit Sub
 
-            lblDisplay.Text = ReceiveDataCaratHundred & "." & ReceiveDataCaratOneTenth &
+            lblDisplay.Text = If(ReceiveDataCarat < 0 And ReceiveDataCaratHundred = 0, "-", "") & ReceiveDataCaratHundred & "." & ReceiveDataCaratOneTenth &
                 ReceiveDataCaratOneHundredth
             lblDisplay.Show()
 
@@ -121,7 +121,7 @@ Partial Public Class GARNOZO1
             StartByte1 = 80
             ' The requested index starts at 16 and rises by one per accepted byte. StartByte2 is a
             ' Byte, so once ReceiveCount reaches 240 the conversion throws OverflowException and
-            ' the Catch below shows its message.
+            ' the Catch below shows its message and stops the download.
             StartByte2 = ReceiveCount + 16
             ReadAndWriteToDevice()
 
@@ -158,6 +158,7 @@ Partial Public Class GARNOZO1
 
         Catch ex As Exception
             MsgBox("Time for download Fail.", MsgBoxStyle.Exclamation)
+            StopDownload(True)
         End Try
 
     End Sub
@@ -373,9 +374,13 @@ Partial Public Class GARNOZO1
                 ReceiveDataBuffer2 = InputReportBuffer(2)
 
             Else
-                StopConnect() ' > 4 Stop  Contract
-                StopDownload(False)
-                lblConnectusb.Show()
+                ' This callback runs on a thread-pool thread; the controls and timers belong to the
+                ' UI thread.
+                BeginInvoke(New MethodInvoker(Sub()
+                                                  StopConnect() ' > 4 Stop  Contract
+                                                  StopDownload(False)
+                                                  lblConnectusb.Show()
+                                              End Sub))
             End If
         Catch ex As Exception
 

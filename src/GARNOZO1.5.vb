@@ -231,7 +231,7 @@ Partial Public Class GARNOZO1
 
             End Select
 
-            If ds.Tables("Myquery").Rows.Count <> 0 Then
+            If ds.Tables("Myquery") IsNot Nothing AndAlso ds.Tables("Myquery").Rows.Count <> 0 Then
                 With dtgSQL
                     .Columns(1).HeaderText = "S.G."
                 End With
@@ -256,12 +256,12 @@ Partial Public Class GARNOZO1
 
     Private Sub BindingNavigatorMoveNextItem1_Click(sender As Object, e As EventArgs) Handles BindingNavigatorMoveNextItem.Click
         Count1 += 1
-        If Count1 >= ds1.Tables("Myquery").Rows.Count Then Count1 = 1
+        If Count1 >= ds1.Tables("Myquery").Rows.Count Then Count1 = 0
         cboBn2.Text = ds1.Tables("Myquery").Rows(Count1).Item("Stoneid").ToString
     End Sub
 
     Private Sub BindingNavigatorMovePreviousItem1_Click_1(sender As Object, e As EventArgs)
-        If Bn.BindingSource.Position < Bn.BindingSource.Count Then
+        If Bn.BindingSource.Position > 0 Then
             Count = Bn.BindingSource.Position
             BindingNavigatorMovePreviousItem1.CheckOnClick = True
             cboName.Text = ds.Tables("Myquery").Rows(Count - 1).Item("Stonename").ToString()
@@ -276,7 +276,7 @@ Partial Public Class GARNOZO1
     End Sub
 
     Private Sub BindingNavigatorMoveNextItem1_Click_1(sender As Object, e As EventArgs)
-        If Bn.BindingSource.Position < Bn.BindingSource.Count Then
+        If Bn.BindingSource.Position < Bn.BindingSource.Count - 1 Then
             Count = Bn.BindingSource.Position
             BindingNavigatorMoveNextItem1.CheckOnClick = True
             cboName.Text = ds.Tables("Myquery").Rows(Count + 1).Item("Stonename").ToString
@@ -498,6 +498,9 @@ Partial Public Class GARNOZO1
                     End If
                     Opfiles = SaveFileDialog1.FileName
                 End If
+            Else
+                ' A cancelled dialog keeps the last save's name; the open file stays as it is.
+                Exit Sub
             End If
 
             If Not .FileName = "" Then
@@ -520,6 +523,7 @@ Partial Public Class GARNOZO1
     End Sub
 
     Private Sub BindingNavigatorMoveFirstItem_Click(sender As Object, e As EventArgs) Handles BindingNavigatorMoveFirstItem.Click
+        Count1 = 0
         cboBn2.Text = ds1.Tables("Myquery").Rows(0).Item("Stoneid").ToString
 
     End Sub

@@ -223,10 +223,6 @@ Partial Public Class GARNOZO1
     ''' </summary>
     Private Sub OpenToolStripButton1_Click(sender As Object, e As EventArgs) Handles OpenToolStripButton1.Click
         NewToolStripButton1_Click(sender, e)
-        ToolStripButton1.Enabled = True
-        ToolStripButton2.Enabled = True
-        SaveToolStripButton1.Enabled = True
-        PrintToolStripButton1.Enabled = True
         OpenFileDialog1.Filter = "*.mdb|*.mdb"
         OpenFileDialog1.ShowDialog()
         Opfiles = OpenFileDialog1.FileName
@@ -239,6 +235,10 @@ Partial Public Class GARNOZO1
             Exit Sub
         End If
         ' From here on, adds and deletes go to ConnObjo.
+        ToolStripButton1.Enabled = True
+        ToolStripButton2.Enabled = True
+        SaveToolStripButton1.Enabled = True
+        PrintToolStripButton1.Enabled = True
         Check = 1
         ReportOther()
         ReportOther()

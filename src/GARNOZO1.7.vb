@@ -397,7 +397,7 @@ Partial Public Class GARNOZO1
             For j As Integer = 0 To grdprint.RowCount - 1
                 dr = ds.Tables(0).NewRow
                 For k As Integer = 0 To grdprint.Columns.Count - 1
-                    dr(k) = grdprint.Rows(j).Cells(k).Value
+                    dr(k) = If(grdprint.Rows(j).Cells(k).Value, DBNull.Value)
                 Next
                 ds.Tables(0).Rows.Add(dr)
             Next
@@ -469,10 +469,12 @@ Partial Public Class GARNOZO1
                         ' The first value under InstallRoot is taken as the install path; any
                         ' non-empty string counts as Excel being present.
                         excelPath = regExcel.GetValue(regExcel.GetValueNames(0)).ToString()
+                        regExcel.Close()
                         Exit For
                     End If
                 End If
             Next
+            regOffice.Close()
         End If
         If excelPath <> "" Then
             Return True

@@ -166,7 +166,7 @@ Partial Public Class GARNOZO1
 
 #Region "Shared declaration"
     '000001
-    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Long)
+    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Integer)
 
 #End Region
 

@@ -673,7 +673,7 @@ Partial Public Class GARNOZO_New
     End Sub
 
     Private Sub BindingNavigatorMovePreviousItem1_Click_1(sender As Object, e As EventArgs) Handles BindingNavigatorMovePreviousItem1.Click
-        If Bn.BindingSource.Position < Bn.BindingSource.Count Then
+        If Bn.BindingSource.Position > 0 Then
             Count = Bn.BindingSource.Position
             BindingNavigatorMovePreviousItem1.CheckOnClick = True
             ' Setting cboName.Text selects the neighbouring row by name. That raises
@@ -690,7 +690,7 @@ Partial Public Class GARNOZO_New
     End Sub
 
     Private Sub BindingNavigatorMoveNextItem1_Click_1(sender As Object, e As EventArgs) Handles BindingNavigatorMoveNextItem1.Click
-        If Bn.BindingSource.Position < Bn.BindingSource.Count Then
+        If Bn.BindingSource.Position < Bn.BindingSource.Count - 1 Then
             Count = Bn.BindingSource.Position
             BindingNavigatorMoveNextItem1.CheckOnClick = True
             cboName.Text = ds.Tables("Myquery").Rows(Count + 1).Item("Stonename").ToString

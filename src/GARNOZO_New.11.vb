@@ -94,7 +94,7 @@ Partial Public Class GARNOZO_New
                     oExcel.Cells(Rowindex + 2, Colindex) = mRow(mColumn.ColumnName)
                 Next
             Next
-            oSheet.Range(oSheet.Cells(4, 1), oSheet.Cells(Rowindex + 1, Colindex)).Borders.LineStyle = 1 'When add the data it change to "(4,1)"
+            oSheet.Range(oSheet.Cells(4, 1), oSheet.Cells(Rowindex + 2, Colindex)).Borders.LineStyle = 1 'When add the data it change to "(4,1)"
             oSheet.Columns.AutoFit()
 
             ' The workbook is left open in a visible Excel window for the user to save or close.
@@ -134,6 +134,7 @@ Partial Public Class GARNOZO_New
 
                         If Not officeKey Is Nothing Then
                             sVersion = officeKey.GetValue(officeKey.GetValueNames(0)).ToString()
+                            officeKey.Close()
                             Exit For
                         End If
 
@@ -141,6 +142,7 @@ Partial Public Class GARNOZO_New
                 End If
 
             Next
+            key.Close()
 
         End If
 
@@ -149,7 +151,7 @@ Partial Public Class GARNOZO_New
             Exit Function
 
         Else
-            OpenInExcel = True
+            OpenInExcel = False
             Exit Function
 
         End If
@@ -169,7 +171,7 @@ Partial Public Class GARNOZO_New
 
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
 
-        If txtwidth.Text = "" Or txtDepth.Text = "" Or txtUsd.Text = "" Or txtCweight.Text = "" Or cboGem.Text = "" Or cboShape.Text = "" Then
+        If txtwidth.Text = "" Or txtDepth.Text = "" Or txtUsd.Text = "" Or txtCweight.Text = "" Or cboGem.Text = "" Or cboShape.Text = "" Or (txtLength.Text = "" And cboShape.SelectedIndex <> 6) Then
             MessageBox.Show("Please insert all value", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End If

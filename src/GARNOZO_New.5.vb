@@ -177,7 +177,8 @@ Partial Public Class GARNOZO_New
     End Sub
     ''' <summary>
     ''' Each Clear raises that box's TextChanged. Through the mirror handlers this also empties
-    ''' txtLength, txtwidth, txtDepth, txtSdia, txtSmin and txtSdepth.
+    ''' txtLength, txtwidth and txtDepth. txtSdia, txtSmin and txtSdepth are emptied themselves,
+    ''' since outside ButtonClickState 1 they mirror into the txtSize boxes, not the txtGE boxes.
     ''' </summary>
     Private Sub Cleartext()
         txtSize1.Clear()
@@ -188,6 +189,9 @@ Partial Public Class GARNOZO_New
         txtGESize2.Clear()
         txtGESize3.Clear()
 
+        txtSdia.Clear()
+        txtSmin.Clear()
+        txtSdepth.Clear()
     End Sub
 
 
@@ -288,6 +292,19 @@ Partial Public Class GARNOZO_New
         If txtSize3.Text = "" Then
             txtDepth.Clear()
         Else
+            If decimalSeparator = "," Then
+                If txtSize3.Text.Contains(".") Then
+                    MessageBox.Show($"Please use '{decimalSeparator}' for decimals!", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                    txtSize3.Clear()
+                    Exit Sub
+                End If
+            Else
+                If txtSize3.Text.Contains(",") Then
+                    MessageBox.Show($"Please use '{decimalSeparator}' for decimals!", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                    txtSize3.Clear()
+                    Exit Sub
+                End If
+            End If
             If Not IsNumeric(txtSize3.Text) Then
                 MessageBox.Show("Please insert number only!", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 txtSize3.Clear()
@@ -303,6 +320,19 @@ Partial Public Class GARNOZO_New
         If txtGESize3.Text = "" Then
             txtSdepth.Clear()
         Else
+            If decimalSeparator = "," Then
+                If txtGESize3.Text.Contains(".") Then
+                    MessageBox.Show($"Please use '{decimalSeparator}' for decimals!", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                    txtGESize3.Clear()
+                    Exit Sub
+                End If
+            Else
+                If txtGESize3.Text.Contains(",") Then
+                    MessageBox.Show($"Please use '{decimalSeparator}' for decimals!", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                    txtGESize3.Clear()
+                    Exit Sub
+                End If
+            End If
             If Not IsNumeric(txtGESize3.Text) Then
                 MessageBox.Show("Please insert number only!", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 txtGESize3.Clear()

@@ -263,7 +263,7 @@ Partial Public Class GARNOZO_New
                         If txtSize1.Text = "" Or txtSize2.Text = "" Or txtSize3.Text = "" Or txtSweight.Text = "" Then
                             MessageBox.Show("Please insert all value", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                             Exit Sub
-                        ElseIf Val(txtSize1.Text) = 0 Or Val(txtSize2.Text) = 0 Or Val(txtSize3.Text) = 0 Or Val(txtSweight.Text) = 0 Then
+                        ElseIf CDbl(txtSize1.Text) = 0 Or CDbl(txtSize2.Text) = 0 Or CDbl(txtSize3.Text) = 0 Or CDbl(txtSweight.Text) = 0 Then
 
                             MessageBox.Show("Value should not be 0", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                             Exit Sub
@@ -276,7 +276,7 @@ Partial Public Class GARNOZO_New
                         If txtSize1.Text = "" Or txtSize2.Text = "" Or txtSize3.Text = "" Or txtSweight.Text = "" Then
                             MessageBox.Show("Please insert all value", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                             Exit Sub
-                        ElseIf Val(txtSize1.Text) = 0 Or Val(txtSize2.Text) = 0 Or Val(txtSize3.Text) = 0 Or Val(txtSweight.Text) = 0 Then
+                        ElseIf CDbl(txtSize1.Text) = 0 Or CDbl(txtSize2.Text) = 0 Or CDbl(txtSize3.Text) = 0 Or CDbl(txtSweight.Text) = 0 Then
                             MessageBox.Show("Value should not be 0", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                             Exit Sub
                         Else
@@ -286,7 +286,7 @@ Partial Public Class GARNOZO_New
                         If txtSize1.Text = "" Or txtSize2.Text = "" Or txtSize3.Text = "" Or txtSweight.Text = "" Then
                             MessageBox.Show("Please insert all value", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                             Exit Sub
-                        ElseIf Val(txtSize1.Text) = 0 Or Val(txtSize2.Text) = 0 Or Val(txtSize3.Text) = 0 Or Val(txtSweight.Text) = 0 Then
+                        ElseIf CDbl(txtSize1.Text) = 0 Or CDbl(txtSize2.Text) = 0 Or CDbl(txtSize3.Text) = 0 Or CDbl(txtSweight.Text) = 0 Then
                             MessageBox.Show("Value should not be 0", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                             Exit Sub
                         Else
@@ -301,7 +301,7 @@ Partial Public Class GARNOZO_New
                         If txtSize1.Text = "" Or txtSize2.Text = "" Or txtSize3.Text = "" Or txtSweight.Text = "" Then
                             MessageBox.Show("Please insert all value", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                             Exit Sub
-                        ElseIf Val(txtSize1.Text) = 0 Or Val(txtSize2.Text) = 0 Or Val(txtSize3.Text) = 0 Or Val(txtSweight.Text) = 0 Then
+                        ElseIf CDbl(txtSize1.Text) = 0 Or CDbl(txtSize2.Text) = 0 Or CDbl(txtSize3.Text) = 0 Or CDbl(txtSweight.Text) = 0 Then
                             MessageBox.Show("Value should not be 0", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                             Exit Sub
                         Else
@@ -312,7 +312,7 @@ Partial Public Class GARNOZO_New
                         If txtSize2.Text = "" Or txtSize3.Text = "" Or txtSweight.Text = "" Then
                             MessageBox.Show("Please insert all value", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                             Exit Sub
-                        ElseIf Val(txtSize2.Text) = 0 Or Val(txtSize3.Text) = 0 Or Val(txtSweight.Text) = 0 Then
+                        ElseIf CDbl(txtSize2.Text) = 0 Or CDbl(txtSize3.Text) = 0 Or CDbl(txtSweight.Text) = 0 Then
                             MessageBox.Show("Value should not be 0", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                             Exit Sub
                         Else
@@ -322,7 +322,7 @@ Partial Public Class GARNOZO_New
                         If txtSize1.Text = "" Or txtSize2.Text = "" Or txtSize3.Text = "" Or txtSweight.Text = "" Then
                             MessageBox.Show("Please insert all value", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                             Exit Sub
-                        ElseIf Val(txtSize1.Text) = 0 Or Val(txtSize2.Text) = 0 Or Val(txtSize3.Text) = 0 Or Val(txtSweight.Text) = 0 Then
+                        ElseIf CDbl(txtSize1.Text) = 0 Or CDbl(txtSize2.Text) = 0 Or CDbl(txtSize3.Text) = 0 Or CDbl(txtSweight.Text) = 0 Then
                             MessageBox.Show("Value should not be 0", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                             Exit Sub
                         Else
@@ -333,7 +333,7 @@ Partial Public Class GARNOZO_New
                         If txtSize1.Text = "" Or txtSize2.Text = "" Or txtSize3.Text = "" Then
                             MessageBox.Show("Please insert all value", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                             Exit Sub
-                        ElseIf Val(txtSize1.Text) = 0 Or Val(txtSize2.Text) = 0 Or Val(txtSize3.Text) = 0 Or Val(txtSweight.Text) = 0 Then
+                        ElseIf CDbl(txtSize1.Text) = 0 Or CDbl(txtSize2.Text) = 0 Or CDbl(txtSize3.Text) = 0 Or CDbl(txtSweight.Text) = 0 Then
                             MessageBox.Show("Value should not be 0", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                             Exit Sub
                         Else
@@ -354,7 +354,7 @@ Partial Public Class GARNOZO_New
                         If txtSize1.Text = "" Or txtSize2.Text = "" Or txtSize3.Text = "" Or txtSweight.Text = "" Then
                             MessageBox.Show("Please insert all value", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                             Exit Sub
-                        ElseIf Val(txtSize1.Text) = 0 Or Val(txtSize2.Text) = 0 Or Val(txtSize3.Text) = 0 Or Val(txtSweight.Text) = 0 Then
+                        ElseIf CDbl(txtSize1.Text) = 0 Or CDbl(txtSize2.Text) = 0 Or CDbl(txtSize3.Text) = 0 Or CDbl(txtSweight.Text) = 0 Then
                             MessageBox.Show("Value should not be 0", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                             Exit Sub
                         Else
@@ -364,7 +364,7 @@ Partial Public Class GARNOZO_New
                         If txtSize1.Text = "" Or txtSize2.Text = "" Or txtSize3.Text = "" Or txtSweight.Text = "" Then
                             MessageBox.Show("Please insert all value", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                             Exit Sub
-                        ElseIf Val(txtSize1.Text) = 0 Or Val(txtSize2.Text) = 0 Or Val(txtSize3.Text) = 0 Or Val(txtSweight.Text) = 0 Then
+                        ElseIf CDbl(txtSize1.Text) = 0 Or CDbl(txtSize2.Text) = 0 Or CDbl(txtSize3.Text) = 0 Or CDbl(txtSweight.Text) = 0 Then
                             MessageBox.Show("Value should not be 0", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                             Exit Sub
                         Else
@@ -374,7 +374,7 @@ Partial Public Class GARNOZO_New
                         If txtSize1.Text = "" Or txtSize2.Text = "" Or txtSize3.Text = "" Or txtSweight.Text = "" Then
                             MessageBox.Show("Please insert all value", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                             Exit Sub
-                        ElseIf Val(txtSize1.Text) = 0 Or Val(txtSize2.Text) = 0 Or Val(txtSize3.Text) = 0 Or Val(txtSweight.Text) = 0 Then
+                        ElseIf CDbl(txtSize1.Text) = 0 Or CDbl(txtSize2.Text) = 0 Or CDbl(txtSize3.Text) = 0 Or CDbl(txtSweight.Text) = 0 Then
                             MessageBox.Show("Value should not be 0", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                             Exit Sub
                         Else
@@ -384,7 +384,7 @@ Partial Public Class GARNOZO_New
                         If txtSize1.Text = "" Or txtSize2.Text = "" Or txtSize3.Text = "" Or txtSweight.Text = "" Then
                             MessageBox.Show("Please insert all value", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                             Exit Sub
-                        ElseIf Val(txtSize1.Text) = 0 Or Val(txtSize2.Text) = 0 Or Val(txtSize3.Text) = 0 Or Val(txtSweight.Text) = 0 Then
+                        ElseIf CDbl(txtSize1.Text) = 0 Or CDbl(txtSize2.Text) = 0 Or CDbl(txtSize3.Text) = 0 Or CDbl(txtSweight.Text) = 0 Then
                             MessageBox.Show("Value should not be 0", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                             Exit Sub
                         Else
@@ -394,7 +394,7 @@ Partial Public Class GARNOZO_New
                         If txtSize1.Text = "" Or txtSize2.Text = "" Or txtSize3.Text = "" Or txtSweight.Text = "" Then
                             MessageBox.Show("Please insert all value", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                             Exit Sub
-                        ElseIf Val(txtSize1.Text) = 0 Or Val(txtSize2.Text) = 0 Or Val(txtSize3.Text) = 0 Or Val(txtSweight.Text) = 0 Then
+                        ElseIf CDbl(txtSize1.Text) = 0 Or CDbl(txtSize2.Text) = 0 Or CDbl(txtSize3.Text) = 0 Or CDbl(txtSweight.Text) = 0 Then
                             MessageBox.Show("Value should not be 0", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                             Exit Sub
                         Else
@@ -408,7 +408,7 @@ Partial Public Class GARNOZO_New
                         If txtSize1.Text = "" Or txtSize2.Text = "" Or txtSize3.Text = "" Or txtSweight.Text = "" Then
                             MessageBox.Show("Please insert all value", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                             Exit Sub
-                        ElseIf Val(txtSize1.Text) = 0 Or Val(txtSize2.Text) = 0 Or Val(txtSize3.Text) = 0 Or Val(txtSweight.Text) = 0 Then
+                        ElseIf CDbl(txtSize1.Text) = 0 Or CDbl(txtSize2.Text) = 0 Or CDbl(txtSize3.Text) = 0 Or CDbl(txtSweight.Text) = 0 Then
                             MessageBox.Show("Value should not be 0", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                             Exit Sub
                         Else
@@ -419,7 +419,7 @@ Partial Public Class GARNOZO_New
                             MessageBox.Show("Please insert all value", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                             Call CalClick_Fn2()
                             Exit Sub
-                        ElseIf Val(txtSize2.Text) = 0 Or Val(txtSize3.Text) = 0 Or Val(txtSweight.Text) = 0 Then
+                        ElseIf CDbl(txtSize2.Text) = 0 Or CDbl(txtSize3.Text) = 0 Or CDbl(txtSweight.Text) = 0 Then
                             MessageBox.Show("Value should not be 0", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                             Exit Sub
                         Else
@@ -430,7 +430,7 @@ Partial Public Class GARNOZO_New
                         If txtSize1.Text = "" Or txtSize2.Text = "" Or txtSize3.Text = "" Or txtSweight.Text = "" Then
                             MessageBox.Show("Please insert all value", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                             Exit Sub
-                        ElseIf Val(txtSize1.Text) = 0 Or Val(txtSize2.Text) = 0 Or Val(txtSize3.Text) = 0 Or Val(txtSweight.Text) = 0 Then
+                        ElseIf CDbl(txtSize1.Text) = 0 Or CDbl(txtSize2.Text) = 0 Or CDbl(txtSize3.Text) = 0 Or CDbl(txtSweight.Text) = 0 Then
                             MessageBox.Show("Value should not be 0", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                             Exit Sub
                         Else
@@ -440,7 +440,7 @@ Partial Public Class GARNOZO_New
                         If txtSize1.Text = "" Or txtSize2.Text = "" Or txtSize3.Text = "" Or txtSweight.Text = "" Then
                             MessageBox.Show("Please insert all value", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                             Exit Sub
-                        ElseIf Val(txtSize1.Text) = 0 Or Val(txtSize2.Text) = 0 Or Val(txtSize3.Text) = 0 Or Val(txtSweight.Text) = 0 Then
+                        ElseIf CDbl(txtSize1.Text) = 0 Or CDbl(txtSize2.Text) = 0 Or CDbl(txtSize3.Text) = 0 Or CDbl(txtSweight.Text) = 0 Then
                             MessageBox.Show("Value should not be 0", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                             Exit Sub
                         Else

@@ -373,15 +373,17 @@ Partial Public Class GARNOZO_New
             Dim NewDelegate As ReadInputReportDelegate = CType(ar.AsyncState, ReadInputReportDelegate)
             ' EndInvoke copies the ByRef results of Read back into MyDeviceDetected, the
             ' InputReportBuffer field and InputReportData. This callback runs on a thread-pool
-            ' thread, not the UI thread.
+            ' thread, not the UI thread, so the controls and timers are left to the UI thread.
             NewDelegate.EndInvoke(MyDeviceDetected, InputReportBuffer, InputReportData, ar)
             If (ar.IsCompleted And InputReportData) Then
                 ReceiveDataBuffer1 = InputReportBuffer(1)
                 ReceiveDataBuffer2 = InputReportBuffer(2)
             Else
-                StopConnect()
-                StopDownload(False)
-                lblConnectusb.Show()
+                BeginInvoke(New MethodInvoker(Sub()
+                                                  StopConnect()
+                                                  StopDownload(False)
+                                                  lblConnectusb.Show()
+                                              End Sub))
                 Exit Sub
             End If
         Catch ex As Exception

@@ -210,9 +210,11 @@ Partial Public Class GARNOZO_New
             Catch xc As Exception
                 MessageBox.Show(xc.ToString, "Error")
             End Try
-            With dtgSQL
-                .Columns(1).HeaderText = "S.G."
-            End With
+            If ds.Tables("Myquery") IsNot Nothing AndAlso ds.Tables("Myquery").Rows.Count <> 0 Then
+                With dtgSQL
+                    .Columns(1).HeaderText = "S.G."
+                End With
+            End If
         Else
             clearGrid()
             txtSG.DataBindings.Clear()
@@ -396,7 +398,7 @@ Partial Public Class GARNOZO_New
                         MessageBox.Show(xc.ToString, "Error")
                     End Try
             End Select
-            If ds.Tables("Myquery").Rows.Count <> 0 Then
+            If ds.Tables("Myquery") IsNot Nothing AndAlso ds.Tables("Myquery").Rows.Count <> 0 Then
                 dtgSQL.Columns(1).HeaderText = "S.G."
             End If
 
@@ -420,7 +422,7 @@ Partial Public Class GARNOZO_New
     End Sub
 
     Private Sub clearGrid()
-        ds.Tables("Myquery").Clear()
+        If ds.Tables("Myquery") IsNot Nothing Then ds.Tables("Myquery").Clear()
         dt = ds.Tables("Myquery")
         bs.DataSource = dt
         Me.Bn.BindingSource = bs
@@ -555,6 +557,7 @@ Partial Public Class GARNOZO_New
     End Sub
     Private Sub ReportOther()
         Dim m As Integer = 0
+        Dim conn As OleDbConnection = Nothing
         cboBn2.DataBindings.Clear()
 
         Try ' read all Sheet Name then  read sheet name
@@ -563,7 +566,7 @@ Partial Public Class GARNOZO_New
             Dim connectionString As String = "Provider=Microsoft.ACE.OLEDB.12.0; Data Source=" &
                                          Opfiles & "; Extended Properties='Excel 8.0;HDR=Yes'"
 
-            Dim conn As New OleDbConnection(connectionString)
+            conn = New OleDbConnection(connectionString)
 
             If conn.State = ConnectionState.Closed Then
                 conn.Open()
@@ -605,7 +608,7 @@ Partial Public Class GARNOZO_New
                     m = m + 1
                     Console.WriteLine("Processing Detail {0}", dr.ItemArray(3))
                     Dim al As Integer = m
-                    Dim bl As String = dr.ItemArray(1)
+                    Dim bl As String = dr.ItemArray(1).ToString
                     Dim cl As String = dr.ItemArray(2).ToString
                     Dim dl As String = dr.ItemArray(3).ToString
                     Dim el As String = dr.ItemArray(4).ToString
@@ -639,6 +642,7 @@ Partial Public Class GARNOZO_New
             End If
 
         Catch ex As Exception
+            If conn IsNot Nothing Then conn.Close()
             MessageBox.Show(ex.ToString, "Error")
         End Try
     End Sub

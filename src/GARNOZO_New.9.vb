@@ -133,6 +133,7 @@ Partial Public Class GARNOZO_New
         cboBn2.Text = ds1.Tables("Myquery").Rows(Count1).Item("Stoneid").ToString
     End Sub
     Private Sub BindingNavigatorMoveFirstItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BindingNavigatorMoveFirstItem.Click
+        Count1 = 0
         cboBn2.Text = ds1.Tables("Myquery").Rows(0).Item("Stoneid").ToString
     End Sub
     Private Sub BindingNavigatorMovePreviousItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BindingNavigatorMovePreviousItem.Click
@@ -153,7 +154,7 @@ Partial Public Class GARNOZO_New
         End If
     End Sub
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
-        ' Indices 6 and 7 do not require txtSize1; every other listed shape needs all three sizes
+        ' Index 6 does not require txtSize1; every other listed shape needs all three sizes
         ' and the USD value. An index outside 0 to 8, such as no selection, skips validation
         ' entirely.
         Select Case (cboShape.SelectedIndex())
@@ -193,7 +194,7 @@ Partial Public Class GARNOZO_New
                     Exit Sub
                 End If
             Case 7
-                If txtSize2.Text = "" Or txtSize3.Text = "" Or txtUsd.Text = "" Then
+                If txtSize1.Text = "" Or txtSize2.Text = "" Or txtSize3.Text = "" Or txtUsd.Text = "" Then
                     MessageBox.Show("Please insert all value", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     Exit Sub
                 End If
@@ -374,15 +375,15 @@ Partial Public Class GARNOZO_New
     ''' </summary>
     Private Sub OpenToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenToolStripButton1.Click
         Dim FD As OpenFileDialog
-        ToolStripButton1.Enabled = True
-        ToolStripButton2.Enabled = True
-        SaveToolStripButton1.Enabled = True
-        PrintToolStripButton1.Enabled = True
         FD = New OpenFileDialog()
-        Check = 1
         OpenFileDialog1.Filter = "*.xls|*.xls|*.xlsx|*.xlsx"
         OpenFileDialog1.FileName = ""
         If OpenFileDialog1.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
+            ToolStripButton1.Enabled = True
+            ToolStripButton2.Enabled = True
+            SaveToolStripButton1.Enabled = True
+            PrintToolStripButton1.Enabled = True
+            Check = 1
             ' Close and check old open files
             NewToolStripButton1_Click(sender, e)
             ' End old open files

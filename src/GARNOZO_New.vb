@@ -203,6 +203,6 @@ Partial Public Class GARNOZO_New
     ''' Sleep suspends the calling thread for the given number of milliseconds. If it is called on
     ''' the UI thread, the form does not repaint and no Windows Forms timer ticks until it returns.
     ''' </summary>
-    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Long)
+    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Integer)
 
 End Class

@@ -25,7 +25,12 @@ Public Class DictionaryTests
                      Assert.Equal("Agalmatolite", window.cboName.Text)
                      window.BindingNavigatorMoveLastItem1.PerformClick()
                      Assert.Equal("Zoisite", window.cboName.Text)
+                     ' Next on the last gem and Previous on the first stay where they are.
+                     window.BindingNavigatorMoveNextItem1.PerformClick()
+                     Assert.Equal("Zoisite", window.cboName.Text)
                      window.BindingNavigatorMoveFirstItem1.PerformClick()
+                     Assert.Equal("Actinolite", window.cboName.Text)
+                     window.BindingNavigatorMovePreviousItem1.PerformClick()
                      Assert.Equal("Actinolite", window.cboName.Text)
                      window.cboName.SelectedIndex = 42
                      Assert.Equal("Diamond", window.cboName.Text)
@@ -43,6 +48,8 @@ Public Class DictionaryTests
                      Dim window As GARNOZO_New = MainWindow()
                      window.btnDictonay.PerformClick()
                      Assert.Equal({"Diamond"}, Search(window, "Name", "dia"))
+                     ' Text with no search field chosen finds nothing and shows nothing.
+                     Assert.Empty(Search(window, Nothing, "dia"))
                      Dim bySG As List(Of String) = Search(window, "S.G.", "3.52")
                      Assert.Contains("Diamond", bySG)
                      Assert.Contains("Topaz", bySG)

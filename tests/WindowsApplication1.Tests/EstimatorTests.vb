@@ -120,4 +120,25 @@ Public Class GemstoneEstimatorTests
                  End Using
              End Sub)
     End Sub
+
+    <Fact>
+    Public Sub AWeightBelowOneCaratTypedWithADecimalComma()
+        OnUi(Sub()
+                 Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+                 Dim uiCulture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentUICulture
+                 Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+                 Threading.Thread.CurrentThread.CurrentUICulture = Threading.Thread.CurrentThread.CurrentCulture
+                 Try
+                     Using dialogs As New Dialogs()
+                         ' 0,85 ct, Round 6,50 by 3,90: 0.85 / (6.5² × 3.9 × 0.001909) = 2.70.
+                         Dim window As GARNOZO_New = GemstoneEstimator(6, "0,85", {"", "6,50", "3,90"})
+                         Assert.Empty(dialogs.Messages)
+                         Assert.Equal("2,7", window.txtCweight.Text.Trim())
+                     End Using
+                 Finally
+                     Threading.Thread.CurrentThread.CurrentCulture = culture
+                     Threading.Thread.CurrentThread.CurrentUICulture = uiCulture
+                 End Try
+             End Sub)
+    End Sub
 End Class

@@ -35,6 +35,10 @@ Public Class ReportFileTests
 
                      ' Open reads it back, then Add and Remove go to the opened workbook.
                      window.NewToolStripButton1.PerformClick()
+                     ' A cancelled Open leaves the report as it was, with nothing to remove.
+                     dialogs.Files.Enqueue(Nothing)
+                     window.OpenToolStripButton1.PerformClick()
+                     Assert.False(window.ToolStripButton2.Enabled)
                      dialogs.Files.Enqueue(saved)
                      window.OpenToolStripButton1.PerformClick()
                      Assert.Equal(Path.GetFileNameWithoutExtension(saved), window.txtheading.Text)
@@ -56,6 +60,27 @@ Public Class ReportFileTests
     End Sub
 
     <Fact>
+    Public Sub OpenReadsAStoneWithNoName()
+        OnUi(Sub()
+                 Using dialogs As New Dialogs()
+                     Dim window As GARNOZO_New = Connected(MainWindow().btnReports)
+                     Dim file As String = Path.Combine(Folder, "unnamed-" & Guid.NewGuid().ToString("N") & ".xlsx")
+                     Using book As New XLWorkbook()
+                         Dim sheet As IXLWorksheet = book.AddWorksheet("customerusb")
+                         sheet.Cell(1, 1).InsertData({"StoneID StoneName Shape Length Width Diameter MaxDia MinDia Depth Weight".Split(" "c)})
+                         sheet.Cell(2, 1).InsertData({New Object() {1, Nothing, "Emerald", 7, 5, Nothing, Nothing, Nothing, 3, 0.75}})
+                         sheet.Cell(3, 1).InsertData({New Object() {2, "Ruby", "Oval", Nothing, Nothing, Nothing, 8, 6, 4.5, 1.83}})
+                         book.SaveAs(file)
+                     End Using
+                     dialogs.Files.Enqueue(file)
+                     window.OpenToolStripButton1.PerformClick()
+                     Assert.Equal({"1  Emerald 7 5    3 0.75", "2 Ruby Oval    8 6 4.5 1.83"}, ReportTests.Stones(window))
+                     Assert.Empty(dialogs.Messages)
+                 End Using
+             End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ExcelShowsTheReportUnderItsHeading()
         OnUi(Sub()
                  Using dialogs As New Dialogs()
@@ -64,6 +89,9 @@ Public Class ReportFileTests
                      window.ExcelToolStripButton1.PerformClick()
                      Assert.Equal({"Please insert page heading"}, dialogs.Messages)
                      window.txtheading.Text = "Lot 7"
+                     window.ExcelToolStripButton1.PerformClick()
+                     Assert.Equal("Can not display data in Excel!! Please install Microsoft Office Excel.", dialogs.Messages.Last())
+                     ExcelInstalled()
                      Dim shown As String = Launched(Sub() window.ExcelToolStripButton1.PerformClick())
                      Using book As New XLWorkbook(shown)
                          Dim sheet As IXLWorksheet = book.Worksheet(1)

@@ -25,6 +25,11 @@ Public Class ReportTests
                      window.btnAdd.PerformClick()
                      Estimate(window, "Ruby", 4, {"8", "6", "4.5"})
                      window.btnAdd.PerformClick()
+                     ' A stone whose length is left empty is refused.
+                     window.txtLength.Text = ""
+                     window.btnAdd.PerformClick()
+                     Assert.Equal({"Please insert all value"}, dialogs.Messages)
+                     dialogs.Messages.Clear()
                      window.btnWeightEstimator.PerformClick()
                      Estimate(window, "Emerald", 7, {"7", "5", "3"})
                      window.btnDownload.PerformClick()
@@ -33,6 +38,10 @@ Public Class ReportTests
                      window.btnReports.PerformClick()
                      window.BindingNavigatorMoveLastItem.PerformClick()
                      Assert.Equal("3", window.cboBn2.Text)
+                     window.BindingNavigatorMoveFirstItem.PerformClick()
+                     window.BindingNavigatorMovePreviousItem.PerformClick()
+                     Assert.Equal("1", window.cboBn2.Text)
+                     window.BindingNavigatorMoveLastItem.PerformClick()
                      window.BindingNavigatorMovePreviousItem.PerformClick()
                      Assert.Equal("2", window.cboBn2.Text)
                      window.btnRemove.PerformClick()

@@ -27,6 +27,8 @@ Friend Module TestProgram
         ui.Start()
         Directory.CreateDirectory(Folder)
         Environment.SetEnvironmentVariable("GAUGE_READING_FILE", GaugeFile)
+        ' Mono's machine registry, where a test installs Excel (ExcelInstalled) or leaves it out.
+        Environment.SetEnvironmentVariable("MONO_REGISTRY_PATH", Path.Combine(Folder, "registry"))
         SetReading("0.00")
         Return ui
     End Function
@@ -77,6 +79,11 @@ Friend Module TestProgram
         Return window
     End Function
 
+    ''' <summary>Excel's install key, which the program looks for before it shows the report there.</summary>
+    Friend Sub ExcelInstalled()
+        Microsoft.Win32.Registry.LocalMachine.CreateSubKey("SOFTWARE\Microsoft\Office\16.0\Excel\InstallRoot").SetValue("Path", Folder)
+    End Sub
+
     Friend Sub SetReading(millimetres As String)
         File.WriteAllText(GaugeFile, millimetres)
     End Sub
@@ -105,7 +112,8 @@ End Module
 
 ''' <summary>
 ''' Answers the dialogs the program shows while it lives: each message box's text is kept and the
-''' box closed; a file dialog is given the next queued file name and accepted.
+''' box closed; a file dialog is given the next queued file name and accepted, or cancelled where
+''' that name is Nothing.
 ''' </summary>
 Friend Class Dialogs
     Implements IDisposable
@@ -125,8 +133,10 @@ Friend Class Dialogs
                     Messages.Add(CStr(open.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(open)))
                     open.Close()
                 Case "DialogForm"
-                    open.Controls.OfType(Of ComboBox).Last(Function(box) box.GetType() Is GetType(ComboBox)).Text = Files.Dequeue()
-                    open.Controls.OfType(Of Button).First(Function(button) button.Text = "Save" OrElse button.Text = "Open").PerformClick()
+                    Dim name As String = Files.Dequeue()
+                    Dim answers As String() = If(name Is Nothing, {"Cancel"}, {"Save", "Open"})
+                    open.Controls.OfType(Of ComboBox).Last(Function(box) box.GetType() Is GetType(ComboBox)).Text = name
+                    open.Controls.OfType(Of Button).First(Function(button) answers.Contains(button.Text)).PerformClick()
             End Select
         Next
     End Sub
