@@ -777,15 +777,15 @@ Partial Public Class GARNOZO_New
     End Sub
 
     Private Sub txtGESize1_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtGESize1.GotFocus
-        cboEnter.Text = lblLength.Text
+        cboEnter.Text = lblGELength.Text
     End Sub
 
     Private Sub txtGESize2_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtGESize2.GotFocus
-        cboEnter.Text = lblDiameter.Text
+        cboEnter.Text = lblGEDiameter.Text
     End Sub
 
     Private Sub txtGESize3_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtGESize3.GotFocus
-        cboEnter.Text = lblDepth.Text
+        cboEnter.Text = lblGEDepth.Text
     End Sub
 
 End Class

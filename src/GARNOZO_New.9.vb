@@ -92,7 +92,8 @@ Partial Public Class GARNOZO_New
                     ' The existing file is removed first so SaveAs does not stop at an overwrite
                     ' prompt.
                     If System.IO.File.Exists(SaveFileDialog1.FileName) Then System.IO.File.Delete(SaveFileDialog1.FileName)
-                    workbooks.SaveAs(SaveFileDialog1.FileName, Type.Missing, Type.Missing, _
+                    ' The format follows the name: the older .xls format, or the .xlsx workbook.
+                    workbooks.SaveAs(SaveFileDialog1.FileName, If(System.IO.Path.GetExtension(SaveFileDialog1.FileName) = ".xls", Excel.XlFileFormat.xlExcel8, Excel.XlFileFormat.xlOpenXMLWorkbook), Type.Missing, _
                                      Type.Missing, Type.Missing, Type.Missing, _
                                      Excel.XlSaveAsAccessMode.xlNoChange, Type.Missing, _
                                      Type.Missing, Type.Missing, Type.Missing, Type.Missing)

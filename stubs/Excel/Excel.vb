@@ -1,11 +1,17 @@
 ' Stand-in for Microsoft.Office.Interop.Excel: Excel and COM can't be had here. It holds only the
-' members the program calls, keeps the cells in a ClosedXML workbook and writes a real .xlsx file.
+' members the program calls, keeps the cells in a ClosedXML workbook and writes a real .xlsx file,
+' or an .xls file for xlExcel8 (Biff.vb).
 ' Showing the application (Visible = True) saves the workbook to a temporary file and opens that
 ' with the desktop's handler (xdg-open), as Excel would show it.
 Imports System.IO
 Imports ClosedXML.Excel
 
 Namespace Microsoft.Office.Interop.Excel
+
+    Public Enum XlFileFormat
+        xlOpenXMLWorkbook = 51
+        xlExcel8 = 56
+    End Enum
 
     Public Enum XlSaveAsAccessMode
         xlNoChange = 1
@@ -85,7 +91,11 @@ Namespace Microsoft.Office.Interop.Excel
                           Optional WriteResPassword As Object = Nothing, Optional ReadOnlyRecommended As Object = Nothing, Optional CreateBackup As Object = Nothing,
                           Optional AccessMode As XlSaveAsAccessMode = XlSaveAsAccessMode.xlNoChange, Optional ConflictResolution As Object = Nothing,
                           Optional AddToMru As Object = Nothing, Optional TextCodepage As Object = Nothing, Optional TextVisualLayout As Object = Nothing, Optional Local As Object = Nothing)
-            ' Written through a stream, so a name ending in .xls is kept as the user gave it.
+            If XlFileFormat.xlExcel8.Equals(FileFormat) Then
+                BiffWorkbooks.Write(Book, CStr(Filename))
+                Return
+            End If
+            ' Written through a stream, so the name is kept as the user gave it.
             Using file As New FileStream(CStr(Filename), FileMode.Create)
                 Book.SaveAs(file)
             End Using

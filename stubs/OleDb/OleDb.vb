@@ -1,9 +1,10 @@
 ' Stand-in for the Jet/ACE OLE DB provider, which Mono lacks (its System.Data.OleDb throws
 ' NotImplementedException). Compiled into the program off Windows, these types take the place of
 ' System.Data's and hold only the members the program calls. A database file is an SQLite file
-' (Mono.Data.Sqlite); a workbook (Extended Properties naming Excel) is read with ClosedXML into
-' memory, each sheet a table named after it with its first row as the column names, and written
-' back after every statement that changes it. The SQL and its positional ? parameters run as given.
+' (Mono.Data.Sqlite); a workbook (Extended Properties naming Excel) is read with ClosedXML (an .xls
+' one through the Excel stand-in's BiffWorkbooks) into memory, each sheet a table named after it
+' with its first row as the column names, and written back after every statement that changes it.
+' The SQL and its positional ? parameters run as given.
 Imports System.Data.Common
 Imports System.IO
 Imports ClosedXML.Excel
@@ -58,8 +59,14 @@ Namespace Global.System.Data.OleDb
             Return tables
         End Function
 
+        ' The workbook as it is on disk, in the .xls format or the .xlsx.
+        Private Function ReadWorkbook() As XLWorkbook
+            If BiffWorkbooks.IsBiff(Workbook) Then Return BiffWorkbooks.Read(Workbook)
+            Return New XLWorkbook(New MemoryStream(File.ReadAllBytes(Workbook)))
+        End Function
+
         Private Sub LoadWorkbook()
-            Using file As New FileStream(Workbook, FileMode.Open, FileAccess.Read), book As New XLWorkbook(file)
+            Using book As XLWorkbook = ReadWorkbook()
                 For Each sheet As IXLWorksheet In book.Worksheets
                     Dim lastColumn As Integer = If(sheet.LastColumnUsed()?.ColumnNumber(), 0)
                     Dim lastRow As Integer = If(sheet.LastRowUsed()?.RowNumber(), 0)
@@ -83,7 +90,7 @@ Namespace Global.System.Data.OleDb
         End Sub
 
         Friend Sub SaveWorkbook()
-            Using book As New XLWorkbook(New MemoryStream(File.ReadAllBytes(Workbook)))
+            Using book As XLWorkbook = ReadWorkbook()
                 For Each table As DataRow In GetOleDbSchemaTable(Guid.Empty, Nothing).Rows
                     Dim name As String = CStr(table("TABLE_NAME"))
                     Dim sheet As IXLWorksheet = Nothing
@@ -101,9 +108,13 @@ Namespace Global.System.Data.OleDb
                         Next
                     Next
                 Next
-                Using file As New FileStream(Workbook, FileMode.Create)
-                    book.SaveAs(file)
-                End Using
+                If BiffWorkbooks.IsBiff(Workbook) Then
+                    BiffWorkbooks.Write(book, Workbook)
+                Else
+                    Using file As New FileStream(Workbook, FileMode.Create)
+                        book.SaveAs(file)
+                    End Using
+                End If
             End Using
         End Sub
 

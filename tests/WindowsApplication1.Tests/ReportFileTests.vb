@@ -32,6 +32,15 @@ Public Class ReportFileTests
                          Assert.Equal("1 Diamond Round   6.5   3.9 1", Cells(sheet, 2))
                          Assert.Equal("2 Ruby Oval    8 6 4.5 1.83", Cells(sheet, 3))
                      End Using
+                     ' A name ending in .xls is saved in that older format, which Open reads too.
+                     Dim older As String = Path.ChangeExtension(saved, ".xls")
+                     dialogs.Files.Enqueue(older)
+                     window.SaveToolStripButton1.PerformClick()
+                     Assert.Equal(New Byte() {&HD0, &HCF, &H11, &HE0}, File.ReadAllBytes(older).Take(4))
+                     window.NewToolStripButton1.PerformClick()
+                     dialogs.Files.Enqueue(older)
+                     window.OpenToolStripButton1.PerformClick()
+                     Assert.Equal({"1 Diamond Round   6.5   3.9 1", "2 Ruby Oval    8 6 4.5 1.83"}, ReportTests.Stones(window))
 
                      ' Open reads it back, then Add and Remove go to the opened workbook.
                      window.NewToolStripButton1.PerformClick()
