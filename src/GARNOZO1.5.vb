@@ -241,7 +241,7 @@ Partial Public Class GARNOZO1
 
     Private Sub clearGrid()
 
-        ds.Tables("Myquery").Clear()
+        If ds.Tables("Myquery") IsNot Nothing Then ds.Tables("Myquery").Clear()
         dt = ds.Tables("Myquery")
         bs.DataSource = dt
         Bn.BindingSource = bs
