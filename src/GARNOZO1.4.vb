@@ -143,7 +143,7 @@ Partial Public Class GARNOZO1
 
             ' Ten unmatched replies in a row abort the download; any matching reply resets the
             ' count.
-            If ErrorCount = ProdShowBoxTotal Then
+            If ErrorCount = 10 Then
                 lblConnectusb.Text = "Download Error!!"
                 StopDownload(True)
             End If
@@ -174,7 +174,7 @@ Partial Public Class GARNOZO1
             tmrReceive.Interval = 40
 
             tmrDownload.Enabled = False
-            tmrDownload.Interval = ProdShowBoxTotal
+            tmrDownload.Interval = 10
 
             lblConnectusb.Hide()
             ProgressBarDownloading.Hide()
@@ -893,7 +893,7 @@ TiepTuc:
             ' Ten passes but only five requests, on even passes. Every pass checks whichever reply
             ' bytes are current, so an asynchronous reply that lands after its request is still
             ' seen.
-            For i = 0 To ProdShowBoxTotal - 1
+            For i = 0 To 9
 
                 If i Mod 2 = 0 Then ReadAndWriteToDevice()
 

@@ -460,10 +460,10 @@ Partial Public Class GARNOZO1
         'Detect USB
         If FindTheHID() = False Then
             If MyGARNOZODetected = True Then
-                ' While the gauge was last seen, up to ProdShowBoxTotal misses in a row are
-                ' ignored. With a value of 3, the fourth miss in a row disables the form; once it
-                ' is marked gone, each later miss disables it straight away.
-                If MyGARNOZODetectedFalseCnt < ProdShowBoxTotal Then
+                ' While the gauge was last seen, up to 10 misses in a row are ignored, and the
+                ' eleventh miss in a row disables the form; once it is marked gone, each later
+                ' miss disables it straight away.
+                If MyGARNOZODetectedFalseCnt < 10 Then
                     MyGARNOZODetectedFalseCnt += 1
                     Exit Sub
                 End If

@@ -317,8 +317,8 @@ Partial Class GARNOZO1
         Me.Label3.ForeColor = System.Drawing.SystemColors.ControlText
         Me.Label3.Location = New System.Drawing.Point(223, 214)
         Me.Label3.Name = "Label3"
-        Me.Label3.Size = New System.Drawing.Size(14, ProdPicBoxTotal)
-        Me.Label3.TabIndex = ProdPicBoxTotal
+        Me.Label3.Size = New System.Drawing.Size(14, 15)
+        Me.Label3.TabIndex = 15
         Me.Label3.Text = "$"
         '
         'lblM4
@@ -328,7 +328,7 @@ Partial Class GARNOZO1
         Me.lblM4.ForeColor = System.Drawing.SystemColors.ControlText
         Me.lblM4.Location = New System.Drawing.Point(222, 183)
         Me.lblM4.Name = "lblM4"
-        Me.lblM4.Size = New System.Drawing.Size(32, ProdPicBoxTotal)
+        Me.lblM4.Size = New System.Drawing.Size(32, 15)
         Me.lblM4.TabIndex = 14
         Me.lblM4.Text = "mm."
         '
@@ -339,7 +339,7 @@ Partial Class GARNOZO1
         Me.lblM3.ForeColor = System.Drawing.SystemColors.ControlText
         Me.lblM3.Location = New System.Drawing.Point(222, 152)
         Me.lblM3.Name = "lblM3"
-        Me.lblM3.Size = New System.Drawing.Size(32, ProdPicBoxTotal)
+        Me.lblM3.Size = New System.Drawing.Size(32, 15)
         Me.lblM3.TabIndex = 13
         Me.lblM3.Text = "mm."
         '
@@ -350,7 +350,7 @@ Partial Class GARNOZO1
         Me.lblM2.ForeColor = System.Drawing.SystemColors.ControlText
         Me.lblM2.Location = New System.Drawing.Point(222, 121)
         Me.lblM2.Name = "lblM2"
-        Me.lblM2.Size = New System.Drawing.Size(32, ProdPicBoxTotal)
+        Me.lblM2.Size = New System.Drawing.Size(32, 15)
         Me.lblM2.TabIndex = 12
         Me.lblM2.Text = "mm."
         '
@@ -405,7 +405,7 @@ Partial Class GARNOZO1
         Me.lblIusd.ForeColor = System.Drawing.SystemColors.ControlText
         Me.lblIusd.Location = New System.Drawing.Point(6, 213)
         Me.lblIusd.Name = "lblIusd"
-        Me.lblIusd.Size = New System.Drawing.Size(67, ProdPicBoxTotal)
+        Me.lblIusd.Size = New System.Drawing.Size(67, 15)
         Me.lblIusd.TabIndex = 5
         Me.lblIusd.Text = "Price/Carat"
         '
@@ -416,7 +416,7 @@ Partial Class GARNOZO1
         Me.lblIdept.ForeColor = System.Drawing.SystemColors.ControlText
         Me.lblIdept.Location = New System.Drawing.Point(6, 181)
         Me.lblIdept.Name = "lblIdept"
-        Me.lblIdept.Size = New System.Drawing.Size(40, ProdPicBoxTotal)
+        Me.lblIdept.Size = New System.Drawing.Size(40, 15)
         Me.lblIdept.TabIndex = 4
         Me.lblIdept.Text = "Depth"
         '
@@ -427,7 +427,7 @@ Partial Class GARNOZO1
         Me.lblIwidth.ForeColor = System.Drawing.SystemColors.ControlText
         Me.lblIwidth.Location = New System.Drawing.Point(6, 148)
         Me.lblIwidth.Name = "lblIwidth"
-        Me.lblIwidth.Size = New System.Drawing.Size(38, ProdPicBoxTotal)
+        Me.lblIwidth.Size = New System.Drawing.Size(38, 15)
         Me.lblIwidth.TabIndex = 3
         Me.lblIwidth.Text = "Width"
         '
@@ -438,7 +438,7 @@ Partial Class GARNOZO1
         Me.lblIlength.ForeColor = System.Drawing.SystemColors.ControlText
         Me.lblIlength.Location = New System.Drawing.Point(6, 121)
         Me.lblIlength.Name = "lblIlength"
-        Me.lblIlength.Size = New System.Drawing.Size(45, ProdPicBoxTotal)
+        Me.lblIlength.Size = New System.Drawing.Size(45, 15)
         Me.lblIlength.TabIndex = 2
         Me.lblIlength.Text = "Length"
         '
@@ -449,7 +449,7 @@ Partial Class GARNOZO1
         Me.lblIshape.ForeColor = System.Drawing.SystemColors.ControlText
         Me.lblIshape.Location = New System.Drawing.Point(6, 88)
         Me.lblIshape.Name = "lblIshape"
-        Me.lblIshape.Size = New System.Drawing.Size(43, ProdPicBoxTotal)
+        Me.lblIshape.Size = New System.Drawing.Size(43, 15)
         Me.lblIshape.TabIndex = 1
         Me.lblIshape.Text = "Shape"
         '
@@ -460,7 +460,7 @@ Partial Class GARNOZO1
         Me.lblIgem.ForeColor = System.Drawing.SystemColors.ControlText
         Me.lblIgem.Location = New System.Drawing.Point(6, 54)
         Me.lblIgem.Name = "lblIgem"
-        Me.lblIgem.Size = New System.Drawing.Size(103, ProdPicBoxTotal)
+        Me.lblIgem.Size = New System.Drawing.Size(103, 15)
         Me.lblIgem.TabIndex = 0
         Me.lblIgem.Text = "GemStone Name"
         '
@@ -518,7 +518,7 @@ Partial Class GARNOZO1
         '
         Me.lblConnectusb.AutoSize = True
         Me.lblConnectusb.ForeColor = System.Drawing.Color.Black
-        Me.lblConnectusb.Location = New System.Drawing.Point(ProdShowBoxTotal, 75)
+        Me.lblConnectusb.Location = New System.Drawing.Point(10, 75)
         Me.lblConnectusb.Name = "lblConnectusb"
         Me.lblConnectusb.Size = New System.Drawing.Size(51, 16)
         Me.lblConnectusb.TabIndex = 6
@@ -585,7 +585,7 @@ Partial Class GARNOZO1
         Me.cboEnter.Location = New System.Drawing.Point(9, 191)
         Me.cboEnter.Name = "cboEnter"
         Me.cboEnter.Size = New System.Drawing.Size(105, 24)
-        Me.cboEnter.TabIndex = ProdShowBoxTotal
+        Me.cboEnter.TabIndex = 10
         '
         'cboBn2
         '
@@ -601,7 +601,7 @@ Partial Class GARNOZO1
         Me.Label1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.75!, System.Drawing.FontStyle.Bold)
         Me.Label1.Location = New System.Drawing.Point(323, 19)
         Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(49, ProdPicBoxTotal)
+        Me.Label1.Size = New System.Drawing.Size(49, 15)
         Me.Label1.TabIndex = 2
         Me.Label1.Text = "GO TO"
         '
@@ -782,7 +782,7 @@ Partial Class GARNOZO1
         Me.lblCp.ForeColor = System.Drawing.Color.Black
         Me.lblCp.Location = New System.Drawing.Point(232, 121)
         Me.lblCp.Name = "lblCp"
-        Me.lblCp.Size = New System.Drawing.Size(14, ProdPicBoxTotal)
+        Me.lblCp.Size = New System.Drawing.Size(14, 15)
         Me.lblCp.TabIndex = 7
         Me.lblCp.Text = "$"
         '
@@ -793,7 +793,7 @@ Partial Class GARNOZO1
         Me.lblCct.ForeColor = System.Drawing.Color.Black
         Me.lblCct.Location = New System.Drawing.Point(232, 92)
         Me.lblCct.Name = "lblCct"
-        Me.lblCct.Size = New System.Drawing.Size(16, ProdPicBoxTotal)
+        Me.lblCct.Size = New System.Drawing.Size(16, 15)
         Me.lblCct.TabIndex = 6
         Me.lblCct.Text = "ct"
         '
@@ -802,9 +802,9 @@ Partial Class GARNOZO1
         Me.lblCprice.AutoSize = True
         Me.lblCprice.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.75!)
         Me.lblCprice.ForeColor = System.Drawing.Color.Black
-        Me.lblCprice.Location = New System.Drawing.Point(ProdShowBoxTotal, 121)
+        Me.lblCprice.Location = New System.Drawing.Point(10, 121)
         Me.lblCprice.Name = "lblCprice"
-        Me.lblCprice.Size = New System.Drawing.Size(35, ProdPicBoxTotal)
+        Me.lblCprice.Size = New System.Drawing.Size(35, 15)
         Me.lblCprice.TabIndex = 5
         Me.lblCprice.Text = "Price"
         '
@@ -813,9 +813,9 @@ Partial Class GARNOZO1
         Me.lblCweight.AutoSize = True
         Me.lblCweight.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.75!)
         Me.lblCweight.ForeColor = System.Drawing.Color.Black
-        Me.lblCweight.Location = New System.Drawing.Point(ProdShowBoxTotal, 92)
+        Me.lblCweight.Location = New System.Drawing.Point(10, 92)
         Me.lblCweight.Name = "lblCweight"
-        Me.lblCweight.Size = New System.Drawing.Size(45, ProdPicBoxTotal)
+        Me.lblCweight.Size = New System.Drawing.Size(45, 15)
         Me.lblCweight.TabIndex = 4
         Me.lblCweight.Text = "Weight"
         '
@@ -896,7 +896,7 @@ Partial Class GARNOZO1
         Me.pbProd4.Name = "pbProd4"
         Me.pbProd4.Size = New System.Drawing.Size(120, 78)
         Me.pbProd4.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
-        Me.pbProd4.TabIndex = ProdShowBoxTotal
+        Me.pbProd4.TabIndex = 10
         Me.pbProd4.TabStop = False
         '
         'pbProd6
@@ -962,7 +962,7 @@ Partial Class GARNOZO1
         Me.pbProd5.Name = "pbProd5"
         Me.pbProd5.Size = New System.Drawing.Size(120, 79)
         Me.pbProd5.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
-        Me.pbProd5.TabIndex = ProdPicBoxTotal
+        Me.pbProd5.TabIndex = 15
         Me.pbProd5.TabStop = False
         '
         'pbProd10
@@ -1029,7 +1029,7 @@ Partial Class GARNOZO1
         Me.GroupBox2.Location = New System.Drawing.Point(280, 61)
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.Size = New System.Drawing.Size(200, 100)
-        Me.GroupBox2.TabIndex = ProdPicBoxTotal
+        Me.GroupBox2.TabIndex = 15
         Me.GroupBox2.TabStop = False
         Me.GroupBox2.Text = "GroupBox2"
         '
@@ -1040,7 +1040,7 @@ Partial Class GARNOZO1
         Me.Label2.ForeColor = System.Drawing.Color.Black
         Me.Label2.Location = New System.Drawing.Point(242, 167)
         Me.Label2.Name = "Label2"
-        Me.Label2.Size = New System.Drawing.Size(32, ProdPicBoxTotal)
+        Me.Label2.Size = New System.Drawing.Size(32, 15)
         Me.Label2.TabIndex = 14
         Me.Label2.Text = "mm."
         '
@@ -1051,7 +1051,7 @@ Partial Class GARNOZO1
         Me.lblM7.ForeColor = System.Drawing.Color.Black
         Me.lblM7.Location = New System.Drawing.Point(242, 134)
         Me.lblM7.Name = "lblM7"
-        Me.lblM7.Size = New System.Drawing.Size(32, ProdPicBoxTotal)
+        Me.lblM7.Size = New System.Drawing.Size(32, 15)
         Me.lblM7.TabIndex = 13
         Me.lblM7.Text = "mm."
         '
@@ -1062,7 +1062,7 @@ Partial Class GARNOZO1
         Me.lblM6.ForeColor = System.Drawing.Color.Black
         Me.lblM6.Location = New System.Drawing.Point(242, 104)
         Me.lblM6.Name = "lblM6"
-        Me.lblM6.Size = New System.Drawing.Size(32, ProdPicBoxTotal)
+        Me.lblM6.Size = New System.Drawing.Size(32, 15)
         Me.lblM6.TabIndex = 12
         Me.lblM6.Text = "mm."
         '
@@ -1073,7 +1073,7 @@ Partial Class GARNOZO1
         Me.lblCt.ForeColor = System.Drawing.Color.Black
         Me.lblCt.Location = New System.Drawing.Point(247, 69)
         Me.lblCt.Name = "lblCt"
-        Me.lblCt.Size = New System.Drawing.Size(19, ProdPicBoxTotal)
+        Me.lblCt.Size = New System.Drawing.Size(19, 15)
         Me.lblCt.TabIndex = 11
         Me.lblCt.Text = "ct."
         '
@@ -1084,7 +1084,7 @@ Partial Class GARNOZO1
         Me.cboSshape.Location = New System.Drawing.Point(90, 28)
         Me.cboSshape.Name = "cboSshape"
         Me.cboSshape.Size = New System.Drawing.Size(176, 24)
-        Me.cboSshape.TabIndex = ProdShowBoxTotal
+        Me.cboSshape.TabIndex = 10
         Me.cboSshape.Text = "Cushion"
         '
         'txtSdepth
@@ -1126,7 +1126,7 @@ Partial Class GARNOZO1
         Me.lblSdepth.ForeColor = System.Drawing.Color.Black
         Me.lblSdepth.Location = New System.Drawing.Point(13, 164)
         Me.lblSdepth.Name = "lblSdepth"
-        Me.lblSdepth.Size = New System.Drawing.Size(40, ProdPicBoxTotal)
+        Me.lblSdepth.Size = New System.Drawing.Size(40, 15)
         Me.lblSdepth.TabIndex = 4
         Me.lblSdepth.Text = "Depth"
         '
@@ -1137,7 +1137,7 @@ Partial Class GARNOZO1
         Me.lblSmin.ForeColor = System.Drawing.Color.Black
         Me.lblSmin.Location = New System.Drawing.Point(14, 133)
         Me.lblSmin.Name = "lblSmin"
-        Me.lblSmin.Size = New System.Drawing.Size(53, ProdPicBoxTotal)
+        Me.lblSmin.Size = New System.Drawing.Size(53, 15)
         Me.lblSmin.TabIndex = 3
         Me.lblSmin.Text = "Min.Dia."
         '
@@ -1148,7 +1148,7 @@ Partial Class GARNOZO1
         Me.lblSdia.ForeColor = System.Drawing.Color.Black
         Me.lblSdia.Location = New System.Drawing.Point(13, 100)
         Me.lblSdia.Name = "lblSdia"
-        Me.lblSdia.Size = New System.Drawing.Size(58, ProdPicBoxTotal)
+        Me.lblSdia.Size = New System.Drawing.Size(58, 15)
         Me.lblSdia.TabIndex = 2
         Me.lblSdia.Text = "Diameter"
         '
@@ -1159,7 +1159,7 @@ Partial Class GARNOZO1
         Me.lblSweight.ForeColor = System.Drawing.Color.Black
         Me.lblSweight.Location = New System.Drawing.Point(14, 64)
         Me.lblSweight.Name = "lblSweight"
-        Me.lblSweight.Size = New System.Drawing.Size(45, ProdPicBoxTotal)
+        Me.lblSweight.Size = New System.Drawing.Size(45, 15)
         Me.lblSweight.TabIndex = 1
         Me.lblSweight.Text = "Weight"
         '
@@ -1170,7 +1170,7 @@ Partial Class GARNOZO1
         Me.lblSshape.ForeColor = System.Drawing.Color.Black
         Me.lblSshape.Location = New System.Drawing.Point(14, 28)
         Me.lblSshape.Name = "lblSshape"
-        Me.lblSshape.Size = New System.Drawing.Size(43, ProdPicBoxTotal)
+        Me.lblSshape.Size = New System.Drawing.Size(43, 15)
         Me.lblSshape.TabIndex = 0
         Me.lblSshape.Text = "Shape"
         '
@@ -1393,7 +1393,7 @@ Partial Class GARNOZO1
         Me.lbHeading.Location = New System.Drawing.Point(6, 22)
         Me.lbHeading.Name = "lbHeading"
         Me.lbHeading.Size = New System.Drawing.Size(118, 21)
-        Me.lbHeading.TabIndex = ProdShowBoxTotal
+        Me.lbHeading.TabIndex = 10
         Me.lbHeading.Text = "Page Heading"
         '
         'gbDic

@@ -179,8 +179,8 @@ Partial Public Class GARNOZO_New
             End If
 
             ' ErrorCount counts consecutive mismatches only, since any matching reply resets it to
-            ' 0. The download stops when the count reaches ProdShowBoxTotal.
-            If ErrorCount = ProdShowBoxTotal Then
+            ' 0. The download stops when the count reaches 10.
+            If ErrorCount = 10 Then
                 lblConnectusb.Text = "Download Error!!"
                 StopDownload(True)
             End If
@@ -213,7 +213,7 @@ Partial Public Class GARNOZO_New
             tmrReceive.Interval = 40
 
             tmrDownload.Enabled = False
-            tmrDownload.Interval = ProdShowBoxTotal
+            tmrDownload.Interval = 10
 
             ProgressBarDownloading.Hide()
 
@@ -593,7 +593,7 @@ Partial Public Class GARNOZO_New
                 ' Weight is three big-endian bytes in hundredths. For example, bytes 0x00, 0x04
                 ' and 0xD2 give 1234, which is a weight of 12.34. The lower two bytes always come
                 ' from offsets 11 and 12 of the record.
-                Stone(StoneIndex + 1).Weight = (StoneBuffer(StoneIndex * 12 + ProdShowBoxTotal) * &H10000 + StoneBuffer(StoneIndex * 12 + 11) * &H100& + StoneBuffer(StoneIndex * 12 + 12)) / 100
+                Stone(StoneIndex + 1).Weight = (StoneBuffer(StoneIndex * 12 + 10) * &H10000 + StoneBuffer(StoneIndex * 12 + 11) * &H100& + StoneBuffer(StoneIndex * 12 + 12)) / 100
             Next StoneIndex
 
         Catch ex As Exception

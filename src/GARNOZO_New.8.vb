@@ -111,7 +111,7 @@ Partial Public Class GARNOZO_New
 
             ReadAndWriteToDevice()        ' Stopped Command
 
-            For LoopCount = 0 To ProdShowBoxTotal - 1                 ' Search Begin code
+            For LoopCount = 0 To 9                 ' Search Begin code
 
                 If LoopCount Mod 2 = 0 Then
                     ReadAndWriteToDevice()

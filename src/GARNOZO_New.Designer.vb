@@ -561,7 +561,7 @@ Partial Class GARNOZO_New
         Me.lblCct.ForeColor = System.Drawing.Color.Black
         Me.lblCct.Location = New System.Drawing.Point(232, 35)
         Me.lblCct.Name = "lblCct"
-        Me.lblCct.Size = New System.Drawing.Size(16, ProdPicBoxTotal)
+        Me.lblCct.Size = New System.Drawing.Size(16, 15)
         Me.lblCct.TabIndex = 29
         Me.lblCct.Text = "ct"
         '
@@ -572,7 +572,7 @@ Partial Class GARNOZO_New
         Me.lblCp.ForeColor = System.Drawing.Color.Black
         Me.lblCp.Location = New System.Drawing.Point(232, 62)
         Me.lblCp.Name = "lblCp"
-        Me.lblCp.Size = New System.Drawing.Size(14, ProdPicBoxTotal)
+        Me.lblCp.Size = New System.Drawing.Size(14, 15)
         Me.lblCp.TabIndex = 28
         Me.lblCp.Text = "$"
         '
@@ -610,7 +610,7 @@ Partial Class GARNOZO_New
         Me.lblCprice.ForeColor = System.Drawing.Color.Black
         Me.lblCprice.Location = New System.Drawing.Point(17, 62)
         Me.lblCprice.Name = "lblCprice"
-        Me.lblCprice.Size = New System.Drawing.Size(35, ProdPicBoxTotal)
+        Me.lblCprice.Size = New System.Drawing.Size(35, 15)
         Me.lblCprice.TabIndex = 25
         Me.lblCprice.Text = "Price"
         '
@@ -621,7 +621,7 @@ Partial Class GARNOZO_New
         Me.lblCweight.ForeColor = System.Drawing.Color.Black
         Me.lblCweight.Location = New System.Drawing.Point(17, 35)
         Me.lblCweight.Name = "lblCweight"
-        Me.lblCweight.Size = New System.Drawing.Size(45, ProdPicBoxTotal)
+        Me.lblCweight.Size = New System.Drawing.Size(45, 15)
         Me.lblCweight.TabIndex = 24
         Me.lblCweight.Text = "Weight"
         '
@@ -654,7 +654,7 @@ Partial Class GARNOZO_New
         Me.Label2.ForeColor = System.Drawing.Color.Black
         Me.Label2.Location = New System.Drawing.Point(228, 134)
         Me.Label2.Name = "Label2"
-        Me.Label2.Size = New System.Drawing.Size(32, ProdPicBoxTotal)
+        Me.Label2.Size = New System.Drawing.Size(32, 15)
         Me.Label2.TabIndex = 23
         Me.Label2.Text = "mm."
         '
@@ -665,7 +665,7 @@ Partial Class GARNOZO_New
         Me.lblM7.ForeColor = System.Drawing.Color.Black
         Me.lblM7.Location = New System.Drawing.Point(228, 105)
         Me.lblM7.Name = "lblM7"
-        Me.lblM7.Size = New System.Drawing.Size(32, ProdPicBoxTotal)
+        Me.lblM7.Size = New System.Drawing.Size(32, 15)
         Me.lblM7.TabIndex = 22
         Me.lblM7.Text = "mm."
         '
@@ -676,7 +676,7 @@ Partial Class GARNOZO_New
         Me.lblM6.ForeColor = System.Drawing.Color.Black
         Me.lblM6.Location = New System.Drawing.Point(228, 76)
         Me.lblM6.Name = "lblM6"
-        Me.lblM6.Size = New System.Drawing.Size(32, ProdPicBoxTotal)
+        Me.lblM6.Size = New System.Drawing.Size(32, 15)
         Me.lblM6.TabIndex = 21
         Me.lblM6.Text = "mm."
         '
@@ -711,7 +711,7 @@ Partial Class GARNOZO_New
         Me.lblSdepth.ForeColor = System.Drawing.Color.Black
         Me.lblSdepth.Location = New System.Drawing.Point(22, 134)
         Me.lblSdepth.Name = "lblSdepth"
-        Me.lblSdepth.Size = New System.Drawing.Size(40, ProdPicBoxTotal)
+        Me.lblSdepth.Size = New System.Drawing.Size(40, 15)
         Me.lblSdepth.TabIndex = 17
         Me.lblSdepth.Text = "Depth"
         '
@@ -722,7 +722,7 @@ Partial Class GARNOZO_New
         Me.lblSmin.ForeColor = System.Drawing.Color.Black
         Me.lblSmin.Location = New System.Drawing.Point(22, 105)
         Me.lblSmin.Name = "lblSmin"
-        Me.lblSmin.Size = New System.Drawing.Size(38, ProdPicBoxTotal)
+        Me.lblSmin.Size = New System.Drawing.Size(38, 15)
         Me.lblSmin.TabIndex = 16
         Me.lblSmin.Text = "Width"
         '
@@ -733,8 +733,8 @@ Partial Class GARNOZO_New
         Me.lblSdia.ForeColor = System.Drawing.Color.Black
         Me.lblSdia.Location = New System.Drawing.Point(22, 76)
         Me.lblSdia.Name = "lblSdia"
-        Me.lblSdia.Size = New System.Drawing.Size(45, ProdPicBoxTotal)
-        Me.lblSdia.TabIndex = ProdPicBoxTotal
+        Me.lblSdia.Size = New System.Drawing.Size(45, 15)
+        Me.lblSdia.TabIndex = 15
         Me.lblSdia.Text = "Length"
         '
         'lblCt
@@ -744,7 +744,7 @@ Partial Class GARNOZO_New
         Me.lblCt.ForeColor = System.Drawing.Color.Black
         Me.lblCt.Location = New System.Drawing.Point(232, 48)
         Me.lblCt.Name = "lblCt"
-        Me.lblCt.Size = New System.Drawing.Size(16, ProdPicBoxTotal)
+        Me.lblCt.Size = New System.Drawing.Size(16, 15)
         Me.lblCt.TabIndex = 4
         Me.lblCt.Text = "ct"
         '
@@ -763,7 +763,7 @@ Partial Class GARNOZO_New
         Me.lblSshape.ForeColor = System.Drawing.Color.Black
         Me.lblSshape.Location = New System.Drawing.Point(22, 18)
         Me.lblSshape.Name = "lblSshape"
-        Me.lblSshape.Size = New System.Drawing.Size(43, ProdPicBoxTotal)
+        Me.lblSshape.Size = New System.Drawing.Size(43, 15)
         Me.lblSshape.TabIndex = 1
         Me.lblSshape.Text = "Shape"
         '
@@ -771,7 +771,7 @@ Partial Class GARNOZO_New
         '
         Me.cboSshape.FormattingEnabled = True
         Me.cboSshape.Items.AddRange(New Object() {"Cushion", "Cabochon", "Heart", "Marquise", "Oval", "Pear", "Round", "Emerald", "Rectangular"})
-        Me.cboSshape.Location = New System.Drawing.Point(107, ProdPicBoxTotal)
+        Me.cboSshape.Location = New System.Drawing.Point(107, 15)
         Me.cboSshape.Name = "cboSshape"
         Me.cboSshape.Size = New System.Drawing.Size(145, 21)
         Me.cboSshape.TabIndex = 0
@@ -785,7 +785,7 @@ Partial Class GARNOZO_New
         Me.lblSweight.ForeColor = System.Drawing.Color.Black
         Me.lblSweight.Location = New System.Drawing.Point(22, 48)
         Me.lblSweight.Name = "lblSweight"
-        Me.lblSweight.Size = New System.Drawing.Size(45, ProdPicBoxTotal)
+        Me.lblSweight.Size = New System.Drawing.Size(45, 15)
         Me.lblSweight.TabIndex = 3
         Me.lblSweight.Text = "Weight"
         '
@@ -824,7 +824,7 @@ Partial Class GARNOZO_New
         Me.lblM4.ForeColor = System.Drawing.SystemColors.ControlText
         Me.lblM4.Location = New System.Drawing.Point(227, 120)
         Me.lblM4.Name = "lblM4"
-        Me.lblM4.Size = New System.Drawing.Size(32, ProdPicBoxTotal)
+        Me.lblM4.Size = New System.Drawing.Size(32, 15)
         Me.lblM4.TabIndex = 36
         Me.lblM4.Text = "mm."
         '
@@ -835,7 +835,7 @@ Partial Class GARNOZO_New
         Me.lblM3.ForeColor = System.Drawing.SystemColors.ControlText
         Me.lblM3.Location = New System.Drawing.Point(227, 94)
         Me.lblM3.Name = "lblM3"
-        Me.lblM3.Size = New System.Drawing.Size(32, ProdPicBoxTotal)
+        Me.lblM3.Size = New System.Drawing.Size(32, 15)
         Me.lblM3.TabIndex = 35
         Me.lblM3.Text = "mm."
         '
@@ -846,7 +846,7 @@ Partial Class GARNOZO_New
         Me.lblM2.ForeColor = System.Drawing.SystemColors.ControlText
         Me.lblM2.Location = New System.Drawing.Point(226, 68)
         Me.lblM2.Name = "lblM2"
-        Me.lblM2.Size = New System.Drawing.Size(32, ProdPicBoxTotal)
+        Me.lblM2.Size = New System.Drawing.Size(32, 15)
         Me.lblM2.TabIndex = 34
         Me.lblM2.Text = "mm."
         '
@@ -881,7 +881,7 @@ Partial Class GARNOZO_New
         Me.lblIdept.ForeColor = System.Drawing.SystemColors.ControlText
         Me.lblIdept.Location = New System.Drawing.Point(21, 120)
         Me.lblIdept.Name = "lblIdept"
-        Me.lblIdept.Size = New System.Drawing.Size(40, ProdPicBoxTotal)
+        Me.lblIdept.Size = New System.Drawing.Size(40, 15)
         Me.lblIdept.TabIndex = 30
         Me.lblIdept.Text = "Depth"
         '
@@ -892,7 +892,7 @@ Partial Class GARNOZO_New
         Me.lblIwidth.ForeColor = System.Drawing.SystemColors.ControlText
         Me.lblIwidth.Location = New System.Drawing.Point(21, 94)
         Me.lblIwidth.Name = "lblIwidth"
-        Me.lblIwidth.Size = New System.Drawing.Size(38, ProdPicBoxTotal)
+        Me.lblIwidth.Size = New System.Drawing.Size(38, 15)
         Me.lblIwidth.TabIndex = 29
         Me.lblIwidth.Text = "Width"
         '
@@ -903,7 +903,7 @@ Partial Class GARNOZO_New
         Me.lblIlength.ForeColor = System.Drawing.SystemColors.ControlText
         Me.lblIlength.Location = New System.Drawing.Point(21, 68)
         Me.lblIlength.Name = "lblIlength"
-        Me.lblIlength.Size = New System.Drawing.Size(45, ProdPicBoxTotal)
+        Me.lblIlength.Size = New System.Drawing.Size(45, 15)
         Me.lblIlength.TabIndex = 28
         Me.lblIlength.Text = "Length"
         '
@@ -925,7 +925,7 @@ Partial Class GARNOZO_New
         Me.Label5.ForeColor = System.Drawing.Color.Black
         Me.Label5.Location = New System.Drawing.Point(21, 17)
         Me.Label5.Name = "Label5"
-        Me.Label5.Size = New System.Drawing.Size(64, ProdPicBoxTotal)
+        Me.Label5.Size = New System.Drawing.Size(64, 15)
         Me.Label5.TabIndex = 6
         Me.Label5.Text = "Gemstone"
         '
@@ -936,7 +936,7 @@ Partial Class GARNOZO_New
         Me.Label6.ForeColor = System.Drawing.Color.Black
         Me.Label6.Location = New System.Drawing.Point(21, 41)
         Me.Label6.Name = "Label6"
-        Me.Label6.Size = New System.Drawing.Size(43, ProdPicBoxTotal)
+        Me.Label6.Size = New System.Drawing.Size(43, 15)
         Me.Label6.TabIndex = 7
         Me.Label6.Text = "Shape"
         '
@@ -947,7 +947,7 @@ Partial Class GARNOZO_New
         Me.lblIusd.ForeColor = System.Drawing.Color.Black
         Me.lblIusd.Location = New System.Drawing.Point(21, 146)
         Me.lblIusd.Name = "lblIusd"
-        Me.lblIusd.Size = New System.Drawing.Size(67, ProdPicBoxTotal)
+        Me.lblIusd.Size = New System.Drawing.Size(67, 15)
         Me.lblIusd.TabIndex = 8
         Me.lblIusd.Text = "Price/Carat"
         '
@@ -972,7 +972,7 @@ Partial Class GARNOZO_New
         '
         'txtSGAVGA
         '
-        Me.txtSGAVGA.Location = New System.Drawing.Point(123, ProdPicBoxTotal)
+        Me.txtSGAVGA.Location = New System.Drawing.Point(123, 15)
         Me.txtSGAVGA.Name = "txtSGAVGA"
         Me.txtSGAVGA.Size = New System.Drawing.Size(124, 20)
         Me.txtSGAVGA.TabIndex = 27
@@ -984,8 +984,8 @@ Partial Class GARNOZO_New
         Me.Label3.ForeColor = System.Drawing.Color.Black
         Me.Label3.Location = New System.Drawing.Point(234, 146)
         Me.Label3.Name = "Label3"
-        Me.Label3.Size = New System.Drawing.Size(14, ProdPicBoxTotal)
-        Me.Label3.TabIndex = ProdPicBoxTotal
+        Me.Label3.Size = New System.Drawing.Size(14, 15)
+        Me.Label3.TabIndex = 15
         Me.Label3.Text = "$"
         '
         'gbRPT
@@ -1340,7 +1340,7 @@ Partial Class GARNOZO_New
         'pbHeart
         '
         Me.pbHeart.Image = Global.WindowsApplication1.My.Resources.Resources.heart_shape__blue_gray_
-        Me.pbHeart.Location = New System.Drawing.Point(13, ProdPicBoxTotal)
+        Me.pbHeart.Location = New System.Drawing.Point(13, 15)
         Me.pbHeart.Name = "pbHeart"
         Me.pbHeart.Size = New System.Drawing.Size(566, 458)
         Me.pbHeart.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -1410,7 +1410,7 @@ Partial Class GARNOZO_New
         DataGridViewCellStyle22.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle22.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
         Me.dtgSQL.DefaultCellStyle = DataGridViewCellStyle22
-        Me.dtgSQL.Location = New System.Drawing.Point(0, ProdPicBoxTotal)
+        Me.dtgSQL.Location = New System.Drawing.Point(0, 15)
         Me.dtgSQL.Name = "dtgSQL"
         Me.dtgSQL.ReadOnly = True
         DataGridViewCellStyle23.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
@@ -1837,7 +1837,7 @@ Partial Class GARNOZO_New
         Me.pbGECushion.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.pbGECushion.Image = Global.WindowsApplication1.My.Resources.Resources.GE_cushion_shape__blue_gray_
-        Me.pbGECushion.Location = New System.Drawing.Point(2, ProdPicBoxTotal)
+        Me.pbGECushion.Location = New System.Drawing.Point(2, 15)
         Me.pbGECushion.Name = "pbGECushion"
         Me.pbGECushion.Size = New System.Drawing.Size(589, 262)
         Me.pbGECushion.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -1849,7 +1849,7 @@ Partial Class GARNOZO_New
         Me.pbGECabochon.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.pbGECabochon.Image = Global.WindowsApplication1.My.Resources.Resources.GE_oval_shape__blue_gray_
-        Me.pbGECabochon.Location = New System.Drawing.Point(2, ProdPicBoxTotal)
+        Me.pbGECabochon.Location = New System.Drawing.Point(2, 15)
         Me.pbGECabochon.Name = "pbGECabochon"
         Me.pbGECabochon.Size = New System.Drawing.Size(589, 261)
         Me.pbGECabochon.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -1861,7 +1861,7 @@ Partial Class GARNOZO_New
         Me.pbGEHeart.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.pbGEHeart.Image = Global.WindowsApplication1.My.Resources.Resources.GE_heart_shape__blue_gray_
-        Me.pbGEHeart.Location = New System.Drawing.Point(2, ProdPicBoxTotal)
+        Me.pbGEHeart.Location = New System.Drawing.Point(2, 15)
         Me.pbGEHeart.Name = "pbGEHeart"
         Me.pbGEHeart.Size = New System.Drawing.Size(589, 262)
         Me.pbGEHeart.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -1873,7 +1873,7 @@ Partial Class GARNOZO_New
         Me.pbGEMarquise.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.pbGEMarquise.Image = Global.WindowsApplication1.My.Resources.Resources.GE_marquise_shape__blue_gray_
-        Me.pbGEMarquise.Location = New System.Drawing.Point(2, ProdPicBoxTotal)
+        Me.pbGEMarquise.Location = New System.Drawing.Point(2, 15)
         Me.pbGEMarquise.Name = "pbGEMarquise"
         Me.pbGEMarquise.Size = New System.Drawing.Size(589, 262)
         Me.pbGEMarquise.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -1885,11 +1885,11 @@ Partial Class GARNOZO_New
         Me.pbGEOval.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.pbGEOval.Image = Global.WindowsApplication1.My.Resources.Resources.GE_ovta_shape__blue_gray_
-        Me.pbGEOval.Location = New System.Drawing.Point(2, ProdPicBoxTotal)
+        Me.pbGEOval.Location = New System.Drawing.Point(2, 15)
         Me.pbGEOval.Name = "pbGEOval"
         Me.pbGEOval.Size = New System.Drawing.Size(589, 261)
         Me.pbGEOval.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
-        Me.pbGEOval.TabIndex = ProdShowBoxTotal
+        Me.pbGEOval.TabIndex = 10
         Me.pbGEOval.TabStop = False
         '
         'pbGEPear
@@ -1897,7 +1897,7 @@ Partial Class GARNOZO_New
         Me.pbGEPear.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.pbGEPear.Image = Global.WindowsApplication1.My.Resources.Resources.GE_pear_shape__blue_gray_
-        Me.pbGEPear.Location = New System.Drawing.Point(2, ProdPicBoxTotal)
+        Me.pbGEPear.Location = New System.Drawing.Point(2, 15)
         Me.pbGEPear.Name = "pbGEPear"
         Me.pbGEPear.Size = New System.Drawing.Size(589, 262)
         Me.pbGEPear.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -1909,7 +1909,7 @@ Partial Class GARNOZO_New
         Me.pbGEEmerald.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.pbGEEmerald.Image = Global.WindowsApplication1.My.Resources.Resources.GE_square_emarald_shape__blue_gray_
-        Me.pbGEEmerald.Location = New System.Drawing.Point(2, ProdPicBoxTotal)
+        Me.pbGEEmerald.Location = New System.Drawing.Point(2, 15)
         Me.pbGEEmerald.Name = "pbGEEmerald"
         Me.pbGEEmerald.Size = New System.Drawing.Size(589, 262)
         Me.pbGEEmerald.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -1921,7 +1921,7 @@ Partial Class GARNOZO_New
         Me.pbGEPrincess.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.pbGEPrincess.Image = Global.WindowsApplication1.My.Resources.Resources.GE_square_princess_shape__blue_gray_
-        Me.pbGEPrincess.Location = New System.Drawing.Point(2, ProdPicBoxTotal)
+        Me.pbGEPrincess.Location = New System.Drawing.Point(2, 15)
         Me.pbGEPrincess.Name = "pbGEPrincess"
         Me.pbGEPrincess.Size = New System.Drawing.Size(589, 262)
         Me.pbGEPrincess.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -1933,7 +1933,7 @@ Partial Class GARNOZO_New
         Me.pbGERound.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.pbGERound.Image = Global.WindowsApplication1.My.Resources.Resources.GE_round_shape__blue_gray_
-        Me.pbGERound.Location = New System.Drawing.Point(2, ProdPicBoxTotal)
+        Me.pbGERound.Location = New System.Drawing.Point(2, 15)
         Me.pbGERound.Name = "pbGERound"
         Me.pbGERound.Size = New System.Drawing.Size(589, 262)
         Me.pbGERound.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -1944,7 +1944,7 @@ Partial Class GARNOZO_New
         '
         Me.Panel1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.Panel1.BackColor = System.Drawing.Color.FromArgb(ProdPicBoxTotal, CType(CType(20, Byte), Integer), CType(CType(37, Byte), Integer))
+        Me.Panel1.BackColor = System.Drawing.Color.FromArgb(15, CType(CType(20, Byte), Integer), CType(CType(37, Byte), Integer))
         Me.Panel1.Controls.Add(Me.PictureBox1)
         Me.Panel1.Controls.Add(Me.btnTutorial)
         Me.Panel1.Controls.Add(Me.Button2)
@@ -1961,7 +1961,7 @@ Partial Class GARNOZO_New
         'PictureBox1
         '
         Me.PictureBox1.Image = CType(resources.GetObject("PictureBox1.Image"), System.Drawing.Image)
-        Me.PictureBox1.Location = New System.Drawing.Point(11, ProdShowBoxTotal)
+        Me.PictureBox1.Location = New System.Drawing.Point(11, 10)
         Me.PictureBox1.Name = "PictureBox1"
         Me.PictureBox1.Size = New System.Drawing.Size(126, 14)
         Me.PictureBox1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -1970,7 +1970,7 @@ Partial Class GARNOZO_New
         '
         'btnTutorial
         '
-        Me.btnTutorial.BackColor = System.Drawing.Color.FromArgb(ProdPicBoxTotal, CType(CType(20, Byte), Integer), CType(CType(37, Byte), Integer))
+        Me.btnTutorial.BackColor = System.Drawing.Color.FromArgb(15, CType(CType(20, Byte), Integer), CType(CType(37, Byte), Integer))
         Me.btnTutorial.Cursor = System.Windows.Forms.Cursors.Hand
         Me.btnTutorial.FlatAppearance.BorderSize = 0
         Me.btnTutorial.FlatStyle = System.Windows.Forms.FlatStyle.Flat
@@ -1988,7 +1988,7 @@ Partial Class GARNOZO_New
         '
         Me.Button2.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.Button2.BackColor = System.Drawing.Color.FromArgb(ProdPicBoxTotal, CType(CType(20, Byte), Integer), CType(CType(37, Byte), Integer))
+        Me.Button2.BackColor = System.Drawing.Color.FromArgb(15, CType(CType(20, Byte), Integer), CType(CType(37, Byte), Integer))
         Me.Button2.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.Button2.Enabled = False
         Me.Button2.FlatAppearance.BorderSize = 0
@@ -2005,7 +2005,7 @@ Partial Class GARNOZO_New
         '
         'btnContactUs
         '
-        Me.btnContactUs.BackColor = System.Drawing.Color.FromArgb(ProdPicBoxTotal, CType(CType(20, Byte), Integer), CType(CType(37, Byte), Integer))
+        Me.btnContactUs.BackColor = System.Drawing.Color.FromArgb(15, CType(CType(20, Byte), Integer), CType(CType(37, Byte), Integer))
         Me.btnContactUs.Cursor = System.Windows.Forms.Cursors.Hand
         Me.btnContactUs.FlatAppearance.BorderSize = 0
         Me.btnContactUs.FlatStyle = System.Windows.Forms.FlatStyle.Flat
@@ -2021,7 +2021,7 @@ Partial Class GARNOZO_New
         '
         'btnReports
         '
-        Me.btnReports.BackColor = System.Drawing.Color.FromArgb(ProdPicBoxTotal, CType(CType(20, Byte), Integer), CType(CType(37, Byte), Integer))
+        Me.btnReports.BackColor = System.Drawing.Color.FromArgb(15, CType(CType(20, Byte), Integer), CType(CType(37, Byte), Integer))
         Me.btnReports.Cursor = System.Windows.Forms.Cursors.Hand
         Me.btnReports.FlatAppearance.BorderSize = 0
         Me.btnReports.FlatStyle = System.Windows.Forms.FlatStyle.Flat
@@ -2031,13 +2031,13 @@ Partial Class GARNOZO_New
         Me.btnReports.Margin = New System.Windows.Forms.Padding(0)
         Me.btnReports.Name = "btnReports"
         Me.btnReports.Size = New System.Drawing.Size(61, 27)
-        Me.btnReports.TabIndex = ProdPicBoxTotal
+        Me.btnReports.TabIndex = 15
         Me.btnReports.Text = "Report"
         Me.btnReports.UseVisualStyleBackColor = False
         '
         'btnDictonay
         '
-        Me.btnDictonay.BackColor = System.Drawing.Color.FromArgb(ProdPicBoxTotal, CType(CType(20, Byte), Integer), CType(CType(37, Byte), Integer))
+        Me.btnDictonay.BackColor = System.Drawing.Color.FromArgb(15, CType(CType(20, Byte), Integer), CType(CType(37, Byte), Integer))
         Me.btnDictonay.Cursor = System.Windows.Forms.Cursors.Hand
         Me.btnDictonay.FlatAppearance.BorderSize = 0
         Me.btnDictonay.FlatStyle = System.Windows.Forms.FlatStyle.Flat
@@ -2053,7 +2053,7 @@ Partial Class GARNOZO_New
         '
         'btnGemstoneEstimator
         '
-        Me.btnGemstoneEstimator.BackColor = System.Drawing.Color.FromArgb(ProdPicBoxTotal, CType(CType(20, Byte), Integer), CType(CType(37, Byte), Integer))
+        Me.btnGemstoneEstimator.BackColor = System.Drawing.Color.FromArgb(15, CType(CType(20, Byte), Integer), CType(CType(37, Byte), Integer))
         Me.btnGemstoneEstimator.Cursor = System.Windows.Forms.Cursors.Hand
         Me.btnGemstoneEstimator.FlatAppearance.BorderSize = 0
         Me.btnGemstoneEstimator.FlatStyle = System.Windows.Forms.FlatStyle.Flat
@@ -2069,7 +2069,7 @@ Partial Class GARNOZO_New
         '
         'btnWeightEstimator
         '
-        Me.btnWeightEstimator.BackColor = System.Drawing.Color.FromArgb(ProdPicBoxTotal, CType(CType(20, Byte), Integer), CType(CType(37, Byte), Integer))
+        Me.btnWeightEstimator.BackColor = System.Drawing.Color.FromArgb(15, CType(CType(20, Byte), Integer), CType(CType(37, Byte), Integer))
         Me.btnWeightEstimator.Cursor = System.Windows.Forms.Cursors.Hand
         Me.btnWeightEstimator.FlatAppearance.BorderSize = 0
         Me.btnWeightEstimator.FlatStyle = System.Windows.Forms.FlatStyle.Flat
