@@ -34,9 +34,9 @@ Partial Public Class GARNOZO_New
         End With
     End Sub
     Private Sub cboShape_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cboShape.KeyDown
-        ' Key code 13 is Enter. For Round the length box is disabled, so focus goes straight to
-        ' the width box, which holds the diameter.
-        If e.KeyCode = 13 Then
+        ' For Round the length box is disabled, so focus goes straight to the width box, which
+        ' holds the diameter.
+        If e.KeyCode = Keys.Enter Then
             If txtLength.Enabled = False Then
                 txtwidth.Focus()
             Else
@@ -223,7 +223,7 @@ Partial Public Class GARNOZO_New
     End Sub
 
     Private Sub cboSshape_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cboSshape.KeyDown
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             txtSweight.Focus()
         End If
     End Sub
@@ -510,7 +510,7 @@ Partial Public Class GARNOZO_New
     End Sub
 
     Private Sub txtLength_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtLength.KeyDown
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             txtwidth.Focus()
         End If
     End Sub
@@ -570,7 +570,7 @@ Partial Public Class GARNOZO_New
     End Sub
 
     Private Sub txtwidth_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtwidth.KeyDown
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             txtDepth.Focus()
         End If
     End Sub
@@ -620,7 +620,7 @@ Partial Public Class GARNOZO_New
     End Sub
 
     Private Sub txtDepth_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtDepth.KeyDown
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             txtUsd.Focus()
         End If
     End Sub
@@ -670,7 +670,7 @@ Partial Public Class GARNOZO_New
     ''' When txtSdia is disabled, as for Round, Enter skips to txtSmin.
     ''' </summary>
     Private Sub txtSweight_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtSweight.KeyDown
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             If txtSdia.Enabled = False Then
                 txtSmin.Focus()
             Else
@@ -716,7 +716,7 @@ Partial Public Class GARNOZO_New
     End Sub
 
     Private Sub txtSdia_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtSdia.KeyDown
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             txtSmin.Focus()
         End If
     End Sub
