@@ -72,7 +72,7 @@ Partial Public Class GARNOZO1
             MaskDataBit = &H7F
             ReceiveDataBuffer2 = MaskDataBit And ReceiveDataBuffer2
 
-            ReceiveData = (CInt(ReceiveDataBuffer2) * 256) + CInt(ReceiveDataBuffer1)
+            ReceiveData = (ReceiveDataBuffer2 * 256) + ReceiveDataBuffer1
 
             Dim CurrentSigned As Byte
             If CheckSigned = &H80 Then
@@ -648,28 +648,28 @@ TiepTuc:
                     ' Pearl is tested before shape, so a pearl gets only a diameter whatever its
                     ' shape code. Example: bytes &H02, &H58 give 600 / 100 = 6.00. Option Compare
                     ' Text makes these string tests case-insensitive.
-                    Stone(i + 1).Diameter = ((StoneBuffer((i * 12) + 4) * 256) + StoneBuffer((i * 12) + 5)) / CDbl(100)
+                    Stone(i + 1).Diameter = ((StoneBuffer((i * 12) + 4) * 256) + StoneBuffer((i * 12) + 5)) / 100
 
                 ElseIf Stone(i + 1).Shape = "Round" Then
-                    Stone(i + 1).Diameter = ((StoneBuffer((i * 12) + 4) * 256) + StoneBuffer((i * 12) + 5)) / CDbl(100)
-                    Stone(i + 1).Depth = ((StoneBuffer((i * 12) + 6) * 256) + StoneBuffer((i * 12) + 7)) / CDbl(100)
+                    Stone(i + 1).Diameter = ((StoneBuffer((i * 12) + 4) * 256) + StoneBuffer((i * 12) + 5)) / 100
+                    Stone(i + 1).Depth = ((StoneBuffer((i * 12) + 6) * 256) + StoneBuffer((i * 12) + 7)) / 100
 
                 ElseIf Stone(i + 1).Shape = "Oval" Then
-                    Stone(i + 1).MaxDiameter = ((StoneBuffer((i * 12) + 4) * 256) + StoneBuffer((i * 12) + 5)) / CDbl(100)
-                    Stone(i + 1).MinDiameter = ((StoneBuffer((i * 12) + 6) * 256) + StoneBuffer((i * 12) + 7)) / CDbl(100)
-                    Stone(i + 1).Depth = ((StoneBuffer((i * 12) + 8) * 256) + StoneBuffer((i * 12) + 9)) / CDbl(100)
+                    Stone(i + 1).MaxDiameter = ((StoneBuffer((i * 12) + 4) * 256) + StoneBuffer((i * 12) + 5)) / 100
+                    Stone(i + 1).MinDiameter = ((StoneBuffer((i * 12) + 6) * 256) + StoneBuffer((i * 12) + 7)) / 100
+                    Stone(i + 1).Depth = ((StoneBuffer((i * 12) + 8) * 256) + StoneBuffer((i * 12) + 9)) / 100
 
                 Else
-                    Stone(i + 1).Length = ((StoneBuffer((i * 12) + 4) * 256) + StoneBuffer((i * 12) + 5)) / CDbl(100)
-                    Stone(i + 1).Width = ((StoneBuffer((i * 12) + 6) * 256) + StoneBuffer((i * 12) + 7)) / CDbl(100)
-                    Stone(i + 1).Depth = ((StoneBuffer((i * 12) + 8) * 256) + StoneBuffer((i * 12) + 9)) / CDbl(100)
+                    Stone(i + 1).Length = ((StoneBuffer((i * 12) + 4) * 256) + StoneBuffer((i * 12) + 5)) / 100
+                    Stone(i + 1).Width = ((StoneBuffer((i * 12) + 6) * 256) + StoneBuffer((i * 12) + 7)) / 100
+                    Stone(i + 1).Depth = ((StoneBuffer((i * 12) + 8) * 256) + StoneBuffer((i * 12) + 9)) / 100
 
 
                 End If
 
 
                 'Stone Weight (3 bytes)
-                Stone(i + 1).Weight = ((StoneBuffer((i * 12) + 10) * 65536) + (StoneBuffer((i * 12) + 11) * 256) + StoneBuffer((i * 12) + 12)) / CDbl(100)
+                Stone(i + 1).Weight = ((StoneBuffer((i * 12) + 10) * 65536) + (StoneBuffer((i * 12) + 11) * 256) + StoneBuffer((i * 12) + 12)) / 100
 
 
             Next i
@@ -772,7 +772,7 @@ TiepTuc:
 
         Catch ex As Exception
             ' On an exception the name becomes "0".
-            Return CStr(0)
+            Return "0"
         End Try
     End Function
 
@@ -802,7 +802,7 @@ TiepTuc:
             Return TempString
 
         Catch ex As Exception
-            Return CStr(0)
+            Return "0"
         End Try
     End Function
 

@@ -453,12 +453,10 @@ Partial Public Class GARNOZO1
 
     Public Function OpenInExcel() As Boolean
         Dim excelPath As String = ""
-        Dim regLocalMachine As RegistryKey
-        regLocalMachine = Registry.LocalMachine
         ' Only numeric subkey names of version 9 or higher are tried; names such as "Common" fail
         ' TryParse. For "16.0", subVersion is 16 and the key opened is "16.0\Excel\InstallRoot".
         ' The first match in enumeration order wins, not the highest version.
-        Dim regOffice As RegistryKey = regLocalMachine.OpenSubKey("SOFTWARE\MicroSoft\Office")
+        Dim regOffice As RegistryKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\MicroSoft\Office")
         If regOffice IsNot Nothing Then
             For Each strSubKey As String In regOffice.GetSubKeyNames
                 Dim version As Integer = 9 '9 = office 2000

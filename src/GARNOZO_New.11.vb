@@ -114,9 +114,8 @@ Partial Public Class GARNOZO_New
 
     Public Function OpenInExcel() As Boolean
         Dim sVersion As String = ""
-        Dim localMachine As RegistryKey = Registry.LocalMachine
         ' Office keeps one subkey per version under this key, for example "16.0".
-        Dim key As RegistryKey = localMachine.OpenSubKey("SOFTWARE\MicroSoft\Office")
+        Dim key As RegistryKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\MicroSoft\Office")
 
         If Not key Is Nothing Then
 

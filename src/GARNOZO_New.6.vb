@@ -19,7 +19,7 @@ Partial Public Class GARNOZO_New
         ' Val reads only "." as the decimal point and stops at the first other character, so
         ' "3,52" would give 3. Swapping the local separator first makes it 3.52.
         If decimalSeparator <> "." Then
-            normalized_SGAV = Val(SGAV.ToString.Replace(decimalSeparator, ".")) 'normalize for CultureInfo.CurrentCulture
+            normalized_SGAV = Val(SGAV.Replace(decimalSeparator, ".")) 'normalize for CultureInfo.CurrentCulture
         Else
             normalized_SGAV = Val(SGAV) 'normalize for CultureInfo.CurrentCulture
         End If
@@ -560,8 +560,7 @@ Partial Public Class GARNOZO_New
                         Concat = ds.Tables("MyQuery").Rows(0).Item(0).ToString
 
                         For index As Integer = 1 To ds.Tables("MyQuery").Rows.Count - 1
-                            Dim Value As String = ds.Tables("MyQuery").Rows(index).Item(0).ToString
-                            Concat += "; " & Value
+                            Concat += "; " & ds.Tables("MyQuery").Rows(index).Item(0).ToString
                         Next index
                         Console.WriteLine(Concat)
                         ' Table lookup by name falls back to a case-insensitive match, so

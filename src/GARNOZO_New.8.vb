@@ -572,16 +572,12 @@ Partial Public Class GARNOZO_New
                 conn.Open()
             End If
 
-            ' Get the Table Schema from OLEDB
-
-            Dim dtSchemaTable As DataTable = conn.GetOleDbSchemaTable(OleDbSchemaGuid.Tables, Nothing)
-
             ' Get the table of schema to take the sheet name inside the table
-            Dim dtSchemaTable2 As DataTable = conn.GetOleDbSchemaTable(OleDbSchemaGuid.Tables, Nothing)
+            Dim dtSchemaTable As DataTable = conn.GetOleDbSchemaTable(OleDbSchemaGuid.Tables, Nothing)
 
             ' take the first row in the sheet name
 
-            Dim SheetName As String = dtSchemaTable2.Rows(0)("TABLE_NAME").ToString()
+            Dim SheetName As String = dtSchemaTable.Rows(0)("TABLE_NAME").ToString()
 
             ' Select all data from excel file
 
@@ -607,20 +603,9 @@ Partial Public Class GARNOZO_New
                 For Each dr As DataRow In dt1.Rows
                     m = m + 1
                     Console.WriteLine("Processing Detail {0}", dr.ItemArray(3))
-                    Dim al As Integer = m
-                    Dim bl As String = dr.ItemArray(1).ToString
-                    Dim cl As String = dr.ItemArray(2).ToString
-                    Dim dl As String = dr.ItemArray(3).ToString
-                    Dim el As String = dr.ItemArray(4).ToString
-                    Dim fl As String = dr.ItemArray(5).ToString
-                    Dim gl As String = dr.ItemArray(6).ToString
-                    Dim hl As String = dr.ItemArray(7).ToString
-                    Dim il As String = dr.ItemArray(8).ToString
-                    Dim jl As String = dr.ItemArray(9).ToString
                     'insert to sql
-                    Dim strsql As String = ""
-                    strsql = "insert into customerusb(stoneid,stonename,shape,length,width,diameter,maxdia,mindia,depth,weight) values("
-                    strsql = strsql & al & ","
+                    Dim strsql As String = "insert into customerusb(stoneid,stonename,shape,length,width,diameter,maxdia,mindia,depth,weight) values("
+                    strsql = strsql & m & ","
                     strsql = strsql & "?,"
                     strsql = strsql & "?,"
                     strsql = strsql & "?,"
@@ -632,8 +617,8 @@ Partial Public Class GARNOZO_New
                     strsql = strsql & "?)"
 
                     da1 = New OleDbDataAdapter(strsql, ConnObjr)
-                    For Each value As String In New String() {bl, cl, dl, el, fl, gl, hl, il, jl}
-                        da1.SelectCommand.Parameters.AddWithValue("?", value)
+                    For column As Integer = 1 To 9
+                        da1.SelectCommand.Parameters.AddWithValue("?", dr.ItemArray(column).ToString)
                     Next
                     da1.Fill(ds1, "Myquery")
                 Next

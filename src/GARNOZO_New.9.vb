@@ -313,7 +313,7 @@ Partial Public Class GARNOZO_New
                     sSql = "delete from customerusb where stoneid=?"
                     ' CInt throws on a non-numeric cboBn2 text. The Catch below then shows the
                     ' message and End closes the application.
-                    da1 = CreateAdapter(sSql, ConnObjR, New Object() {CInt(De)})
+                    da1 = CreateAdapter(sSql, ConnObjR, New Object() {De})
                     ds1.Clear()
                     da1.Fill(ds1, "Myquery")
 
@@ -342,7 +342,7 @@ Partial Public Class GARNOZO_New
                     Dim sSql As String
 
                     sSql = "delete from customerusb where stoneid=?"
-                    da1 = CreateAdapter(sSql, ConnObjO, New Object() {CInt(De)})
+                    da1 = CreateAdapter(sSql, ConnObjO, New Object() {De})
                     ds1.Clear()
                     da1.Fill(ds1, "Myquery")
 
