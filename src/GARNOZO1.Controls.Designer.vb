@@ -1,6 +1,65 @@
 Partial Class GARNOZO1
     Inherits System.Windows.Forms.Form
 
+    Friend WithEvents gbInput As System.Windows.Forms.GroupBox
+    Friend WithEvents lblIwidth As System.Windows.Forms.Label
+    Friend WithEvents lblIlength As System.Windows.Forms.Label
+    Friend WithEvents lblIshape As System.Windows.Forms.Label
+    Friend WithEvents lblIgem As System.Windows.Forms.Label
+    Friend WithEvents txtUsd As System.Windows.Forms.TextBox
+    Friend WithEvents txtDepth As System.Windows.Forms.TextBox
+    Friend WithEvents txtwidth As System.Windows.Forms.TextBox
+    Friend WithEvents txtLength As System.Windows.Forms.TextBox
+    Friend WithEvents lblIusd As System.Windows.Forms.Label
+    Friend WithEvents lblIdept As System.Windows.Forms.Label
+    Friend WithEvents cboShape As System.Windows.Forms.ComboBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents lblM4 As System.Windows.Forms.Label
+    Friend WithEvents lblM3 As System.Windows.Forms.Label
+    Friend WithEvents lblM2 As System.Windows.Forms.Label
+    Friend WithEvents gbUSB As System.Windows.Forms.GroupBox
+    Friend WithEvents btnDownload As System.Windows.Forms.Button
+    Friend WithEvents btnConnect As System.Windows.Forms.Button
+    Friend WithEvents lblDisplay As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents cboGo As System.Windows.Forms.ComboBox
+    Friend WithEvents btnReset As System.Windows.Forms.Button
+    Friend WithEvents btnEnter As System.Windows.Forms.Button
+    Friend WithEvents gbBn2 As System.Windows.Forms.GroupBox
+    Friend WithEvents Bn2 As System.Windows.Forms.BindingNavigator
+    Friend WithEvents ToolStripButton1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BindingNavigatorCountItem As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripButton2 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BindingNavigatorMoveFirstItem As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BindingNavigatorMovePreviousItem As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BindingNavigatorSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents BindingNavigatorPositionItem As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents BindingNavigatorSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents BindingNavigatorMoveNextItem As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BindingNavigatorMoveLastItem As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BindingNavigatorSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents gbCal As System.Windows.Forms.GroupBox
+    Friend WithEvents btnClear As System.Windows.Forms.Button
+    Friend WithEvents btnCal As System.Windows.Forms.Button
+    Friend WithEvents lblCp As System.Windows.Forms.Label
+    Friend WithEvents lblCct As System.Windows.Forms.Label
+    Friend WithEvents lblCprice As System.Windows.Forms.Label
+    Friend WithEvents lblCweight As System.Windows.Forms.Label
+    Friend WithEvents txtCprice As System.Windows.Forms.TextBox
+    Friend WithEvents txtCweight As System.Windows.Forms.TextBox
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Presidium As System.Windows.Forms.Label
+    Friend WithEvents pbProd2 As System.Windows.Forms.PictureBox
+    Friend WithEvents pbProd3 As System.Windows.Forms.PictureBox
+    Friend WithEvents pbProd4 As System.Windows.Forms.PictureBox
+    Friend WithEvents pbProd6 As System.Windows.Forms.PictureBox
+    Friend WithEvents pbProd7 As System.Windows.Forms.PictureBox
+    Friend WithEvents pbProd8 As System.Windows.Forms.PictureBox
+    Friend WithEvents pbProd9 As System.Windows.Forms.PictureBox
+    Friend WithEvents pbProd1 As System.Windows.Forms.PictureBox
+    Friend WithEvents pbProd5 As System.Windows.Forms.PictureBox
+
     Friend WithEvents pbProd10 As System.Windows.Forms.PictureBox
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
     Friend WithEvents tmrAd As System.Windows.Forms.Timer

@@ -1,6 +1,70 @@
 Partial Class GARNOZO_New
     Inherits System.Windows.Forms.Form
 
+    Friend WithEvents GroupBox2 As GroupBox
+    Friend WithEvents lblConnectusb As Label
+    Friend WithEvents btnDisconnect As Button
+    Friend WithEvents btnConnect As Button
+    Friend WithEvents lblSpecification As Label
+    Friend WithEvents lblHeading As Label
+    Friend WithEvents Label3 As Label
+    Friend WithEvents txtUsd As TextBox
+    Friend WithEvents cboGem As ComboBox
+    Friend WithEvents lblIusd As Label
+    Friend WithEvents Label6 As Label
+    Friend WithEvents Label5 As Label
+    Friend WithEvents btnClear As Button
+    Friend WithEvents btnCal As Button
+    Friend WithEvents gbShape As GroupBox
+    Friend WithEvents pbRound As PictureBox
+    Friend WithEvents pbPear As PictureBox
+    Friend WithEvents pbCushion As PictureBox
+    Friend WithEvents pbCabochon As PictureBox
+    Friend WithEvents pbOval As PictureBox
+    Friend WithEvents pbMarquise As PictureBox
+    Friend WithEvents pbHeart As PictureBox
+    Friend WithEvents pbPrincess As PictureBox
+    Friend WithEvents pbEmerald As PictureBox
+    Friend WithEvents lblDepth As Label
+    Friend WithEvents lblDiameter As Label
+    Friend WithEvents ProgressBarDownloading As ProgressBar
+    Friend WithEvents txtSGAVGA As TextBox
+    Friend WithEvents ToolStripStatusLabel1 As ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel2 As ToolStripStatusLabel
+    Friend WithEvents StatusStrip1 As StatusStrip
+    Friend WithEvents tmrChkHID As Timer
+    Friend WithEvents tmrFormClose As Timer
+    Friend WithEvents tmrStartClose As Timer
+    Friend WithEvents tmrReceive As Timer
+    Friend WithEvents tmrDownload As Timer
+    Friend WithEvents tmrAd As Timer
+    Friend WithEvents ToolTip1 As ToolTip
+    Friend WithEvents OpenFileDialog1 As OpenFileDialog
+    Friend WithEvents SaveFileDialog1 As SaveFileDialog
+    Friend WithEvents PageSetupDialog1 As PageSetupDialog
+    Friend WithEvents lblLength As Label
+    Friend WithEvents gbSG As GroupBox
+    Friend WithEvents lblCt As Label
+    Friend WithEvents lblSweight As Label
+    Friend WithEvents txtSweight As TextBox
+    Friend WithEvents lblSshape As Label
+    Friend WithEvents cboSshape As ComboBox
+    Friend WithEvents gbInput As GroupBox
+    Friend WithEvents gbCal As GroupBox
+    Friend WithEvents lblCct As Label
+    Friend WithEvents lblCp As Label
+    Friend WithEvents txtCprice As TextBox
+    Friend WithEvents txtCweight As TextBox
+    Friend WithEvents lblCprice As Label
+    Friend WithEvents lblCweight As Label
+    Friend WithEvents lblM4 As Label
+    Friend WithEvents lblM3 As Label
+    Friend WithEvents lblM2 As Label
+    Friend WithEvents txtDepth As TextBox
+    Friend WithEvents txtwidth As TextBox
+    Friend WithEvents txtLength As TextBox
+    Friend WithEvents lblIdept As Label
+
     Friend WithEvents lblIwidth As Label
     Friend WithEvents lblIlength As Label
     Friend WithEvents Label2 As Label
