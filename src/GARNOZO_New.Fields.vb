@@ -6,7 +6,7 @@ Imports System.Drawing.Color
 Partial Public Class GARNOZO_New
     Inherits System.Windows.Forms.Form
 
-    '=============== General Global Variable part 2 ============
+    '=============== General Global Variables ============
 
     Dim ChkMsg As Boolean = True 'set boolean var to true
 
