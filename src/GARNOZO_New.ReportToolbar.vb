@@ -226,15 +226,15 @@ Partial Public Class GARNOZO_New
                 sSQL = "insert into customerusb(stoneid,stonename,shape,diameter,depth,weight) values(?,?,?,?,?,?)"
                 sValues = New Object() {Num, cboGem.Text, cboShape.Text, txtwidth.Text, txtDepth.Text, txtCweight.Text}
         End Select
-        ' Check picks the store: 0 writes through ConnObjR, 1 writes through ConnObjO. Opening a
+        ' Check picks the store: 0 writes through ConnObjr, 1 writes through ConnObjo. Opening a
         ' file sets it to 1.
         Select Case Check
             Case 0
                 Try
-                    ConnectR()
+                    Connectr()
 
                     ds1.Tables.Clear()
-                    da1 = CreateAdapter(sSQL, ConnObjR, sValues)
+                    da1 = CreateAdapter(sSQL, ConnObjr, sValues)
                     ds1.Clear()
                     ' Fill is used here only to execute the insert. No rows come back into Myquery
                     ' from it.
@@ -254,7 +254,7 @@ Partial Public Class GARNOZO_New
                     ConnectO()
 
                     ds1.Tables.Clear()
-                    da1 = CreateAdapter(sSQL, ConnObjO, sValues)
+                    da1 = CreateAdapter(sSQL, ConnObjo, sValues)
                     ds1.Clear()
                     da1.Fill(ds1, "Myquery")
 
@@ -313,7 +313,7 @@ Partial Public Class GARNOZO_New
                     sSql = "delete from customerusb where stoneid=?"
                     ' CInt throws on a non-numeric cboBn2 text. The Catch below then shows the
                     ' message and End closes the application.
-                    da1 = CreateAdapter(sSql, ConnObjR, New Object() {De})
+                    da1 = CreateAdapter(sSql, ConnObjr, New Object() {De})
                     ds1.Clear()
                     da1.Fill(ds1, "Myquery")
 
@@ -322,7 +322,7 @@ Partial Public Class GARNOZO_New
                     For I = De To Num - 1
                         Y = "update customerusb set stoneid=" & I
                         Y = Y & " where stoneid=" & I + 1
-                        da1 = New OleDbDataAdapter(Y, ConnObjR)
+                        da1 = New OleDbDataAdapter(Y, ConnObjr)
                         ds1.Clear()
                         da1.Fill(ds1, "Myquery")
                     Next I
@@ -342,14 +342,14 @@ Partial Public Class GARNOZO_New
                     Dim sSql As String
 
                     sSql = "delete from customerusb where stoneid=?"
-                    da1 = CreateAdapter(sSql, ConnObjO, New Object() {De})
+                    da1 = CreateAdapter(sSql, ConnObjo, New Object() {De})
                     ds1.Clear()
                     da1.Fill(ds1, "Myquery")
 
                     For I = De To Num - 1
                         Y = "update customerusb set stoneid=" & I
                         Y = Y & " where stoneid=" & I + 1
-                        da1 = New OleDbDataAdapter(Y, ConnObjO)
+                        da1 = New OleDbDataAdapter(Y, ConnObjo)
                         ds1.Clear()
                         da1.Fill(ds1, "Myquery")
                     Next I
@@ -371,7 +371,7 @@ Partial Public Class GARNOZO_New
     End Sub
 
     ''' <summary>
-    ''' Opening a file switches later inserts and deletes to ConnObjO and closes the previous file
+    ''' Opening a file switches later inserts and deletes to ConnObjo and closes the previous file
     ''' through the New handler.
     ''' </summary>
     Private Sub OpenToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenToolStripButton1.Click
