@@ -166,18 +166,18 @@ Partial Public Class GARNOZO1
         ' from an earlier add, download or file open.
         Select Case Check
             Case 0
-                ' De must hold a numeric stoneid, because it is put into the SQL unquoted and used
-                ' as the loop start.
-                De = cboBn2.Text
+                ' DeleteId must hold a numeric stoneid, because it is put into the SQL unquoted and
+                ' used as the loop start.
+                DeleteId = cboBn2.Text
                 Try
-                    sql2 = "delete from customerusb where stoneid=" & De
+                    sql2 = "delete from customerusb where stoneid=" & DeleteId
                     da1 = New OleDbDataAdapter(sql2, ConnObjr)
                     ds1.Clear()
                     da1.Fill(ds1, "Myquery")
                     ' Ids shift down one at a time in ascending order, so each update moves into a
                     ' slot that is already free. With stones 1 to 5 and 3 deleted, 4 becomes 3 and
                     ' then 5 becomes 4. Deleting the last id runs no updates.
-                    For I = De To Num1 - 1
+                    For I = DeleteId To Num1 - 1
                         sql1 = "update customerusb set stoneid=" & I
                         sql1 = sql1 & " where stoneid=" & (I + 1)
                         da1 = New OleDbDataAdapter(sql1, ConnObjr)
@@ -190,13 +190,13 @@ Partial Public Class GARNOZO1
                 End Try
                 showReport()
             Case 1
-                De = cboBn2.Text
+                DeleteId = cboBn2.Text
                 Try
-                    sql2 = "delete from customerusb where stoneid=" & De
+                    sql2 = "delete from customerusb where stoneid=" & DeleteId
                     da1 = New OleDbDataAdapter(sql2, ConnObjo)
                     ds1.Clear()
                     da1.Fill(ds1, "Myquery")
-                    For I = De To Num1 - 1
+                    For I = DeleteId To Num1 - 1
                         sql1 = "update customerusb set stoneid=" & I
                         sql1 = sql1 & " where stoneid=" & (I + 1)
                         da1 = New OleDbDataAdapter(sql1, ConnObjo)

@@ -56,7 +56,7 @@ Partial Public Class GARNOZO1
     Private Maxdia As Double
     Private Mindia As Double
     Private SGAV As String
-    Private De As Integer
+    Private DeleteId As Integer
     Private Check As Integer
     Private da As OleDbDataAdapter
     Private dt As DataTable

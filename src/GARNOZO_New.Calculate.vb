@@ -14,7 +14,7 @@ Partial Public Class GARNOZO_New
         ' Width here is a local Double that shadows the form's Width property, so assigning it
         ' never resizes the form. Length, Depth, Diameter, Usd, Maxdia and Mindia are fields
         ' outside this method, so a blank box leaves the value from an earlier click in place.
-        Dim dsp As Double, Width As Double, lprice As Double, dsgcal As Double, normalized_SGAV As Double, SLength As Double
+        Dim dsp As Double, Width As Double, lprice As Double, dsgcal As Double, normalized_SGAV As Double, SWeight As Double
 
         ' Val reads only "." as the decimal point and stops at the first other character, so
         ' "3,52" would give 3. Swapping the local separator first makes it 3.52.
@@ -246,14 +246,14 @@ Partial Public Class GARNOZO_New
 
 
             Case 1
-                ' txtSweight is required for every shape; its value is held in SLength.
+                ' txtSweight is required for every shape; its value is held in SWeight.
                 If txtSweight.Text = "" Then
                     MessageBox.Show("Please insert all value", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     Call CalClick_Fn2()
                     Exit Sub
                 Else
                     Call CalClick_Fn2()
-                    SLength = txtSweight.Text
+                    SWeight = txtSweight.Text
                 End If
 
                 ' First pass, using Diamond factors for indexes 2 to 8. S.G. = weight / (size term
@@ -270,7 +270,7 @@ Partial Public Class GARNOZO_New
                         Else
                             ' Example: 1.26 / (5 × 7 × 6 × 0.0017) = 1.26 / 0.357 = 3.529, kept as
                             ' 3.53.
-                            dsgcal = SLength / (Depth * Length * Width * 0.0017)
+                            dsgcal = SWeight / (Depth * Length * Width * 0.0017)
                         End If
                     Case 3
                         If txtSize1.Text = "" Or txtSize2.Text = "" Or txtSize3.Text = "" Or txtSweight.Text = "" Then
@@ -280,7 +280,7 @@ Partial Public Class GARNOZO_New
                             MessageBox.Show("Value should not be 0", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                             Exit Sub
                         Else
-                            dsgcal = SLength / (Depth * Length * Width * 0.001581)
+                            dsgcal = SWeight / (Depth * Length * Width * 0.001581)
                         End If
                     Case 4
                         If txtSize1.Text = "" Or txtSize2.Text = "" Or txtSize3.Text = "" Or txtSweight.Text = "" Then
@@ -295,7 +295,7 @@ Partial Public Class GARNOZO_New
                                 Exit Sub
                             End If
                             ' Uses the same squared mean diameter as the weight formula.
-                            dsgcal = SLength / (Depth * ((Maxdia + Mindia) / 2 * ((Maxdia + Mindia) / 2)) * 0.00177)
+                            dsgcal = SWeight / (Depth * ((Maxdia + Mindia) / 2 * ((Maxdia + Mindia) / 2)) * 0.00177)
                         End If
                     Case 5
                         If txtSize1.Text = "" Or txtSize2.Text = "" Or txtSize3.Text = "" Or txtSweight.Text = "" Then
@@ -306,7 +306,7 @@ Partial Public Class GARNOZO_New
                             Exit Sub
                         Else
 
-                            dsgcal = SLength / (Depth * Length * Width * 0.00168)
+                            dsgcal = SWeight / (Depth * Length * Width * 0.00168)
                         End If
                     Case 6
                         If txtSize2.Text = "" Or txtSize3.Text = "" Or txtSweight.Text = "" Then
@@ -316,7 +316,7 @@ Partial Public Class GARNOZO_New
                             MessageBox.Show("Value should not be 0", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                             Exit Sub
                         Else
-                            dsgcal = SLength / (Diameter * Diameter * Depth * 0.001732)
+                            dsgcal = SWeight / (Diameter * Diameter * Depth * 0.001732)
                         End If
                     Case 7
                         If txtSize1.Text = "" Or txtSize2.Text = "" Or txtSize3.Text = "" Or txtSweight.Text = "" Then
@@ -327,7 +327,7 @@ Partial Public Class GARNOZO_New
                             Exit Sub
                         Else
 
-                            dsgcal = SLength / (Depth * Length * Width * 0.002501)
+                            dsgcal = SWeight / (Depth * Length * Width * 0.002501)
                         End If
                     Case 8
                         If txtSize1.Text = "" Or txtSize2.Text = "" Or txtSize3.Text = "" Then
@@ -337,7 +337,7 @@ Partial Public Class GARNOZO_New
                             MessageBox.Show("Value should not be 0", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                             Exit Sub
                         Else
-                            dsgcal = SLength / (Depth * Length * Width * 0.002516)
+                            dsgcal = SWeight / (Depth * Length * Width * 0.002516)
                         End If
                 End Select
                 Dim SGCALavg As Double
@@ -358,7 +358,7 @@ Partial Public Class GARNOZO_New
                             MessageBox.Show("Value should not be 0", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                             Exit Sub
                         Else
-                            dsgcal = SLength / (Depth * Length * Width * 0.0024)
+                            dsgcal = SWeight / (Depth * Length * Width * 0.0024)
                         End If
                     Case 1
                         If txtSize1.Text = "" Or txtSize2.Text = "" Or txtSize3.Text = "" Or txtSweight.Text = "" Then
@@ -368,7 +368,7 @@ Partial Public Class GARNOZO_New
                             MessageBox.Show("Value should not be 0", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                             Exit Sub
                         Else
-                            dsgcal = SLength / (Depth * Length * Width * 0.00265)
+                            dsgcal = SWeight / (Depth * Length * Width * 0.00265)
                         End If
                     Case 2
                         If txtSize1.Text = "" Or txtSize2.Text = "" Or txtSize3.Text = "" Or txtSweight.Text = "" Then
@@ -378,7 +378,7 @@ Partial Public Class GARNOZO_New
                             MessageBox.Show("Value should not be 0", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                             Exit Sub
                         Else
-                            dsgcal = SLength / (Depth * Length * Width * 0.001866)
+                            dsgcal = SWeight / (Depth * Length * Width * 0.001866)
                         End If
                     Case 3
                         If txtSize1.Text = "" Or txtSize2.Text = "" Or txtSize3.Text = "" Or txtSweight.Text = "" Then
@@ -388,7 +388,7 @@ Partial Public Class GARNOZO_New
                             MessageBox.Show("Value should not be 0", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                             Exit Sub
                         Else
-                            dsgcal = SLength / (Depth * Length * Width * 0.00195)
+                            dsgcal = SWeight / (Depth * Length * Width * 0.00195)
                         End If
                     Case 4
                         If txtSize1.Text = "" Or txtSize2.Text = "" Or txtSize3.Text = "" Or txtSweight.Text = "" Then
@@ -402,7 +402,7 @@ Partial Public Class GARNOZO_New
                                 MessageBox.Show("Min.Dia. should not be more than Max.Dia.", "Result", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                                 Exit Sub
                             End If
-                            dsgcal = SLength / (Depth * ((Maxdia + Mindia) / 2 * ((Maxdia + Mindia) / 2)) * 0.00208)
+                            dsgcal = SWeight / (Depth * ((Maxdia + Mindia) / 2 * ((Maxdia + Mindia) / 2)) * 0.00208)
                         End If
                     Case 5
                         If txtSize1.Text = "" Or txtSize2.Text = "" Or txtSize3.Text = "" Or txtSweight.Text = "" Then
@@ -412,7 +412,7 @@ Partial Public Class GARNOZO_New
                             MessageBox.Show("Value should not be 0", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                             Exit Sub
                         Else
-                            dsgcal = SLength / (Depth * Length * Width * 0.001889)
+                            dsgcal = SWeight / (Depth * Length * Width * 0.001889)
                         End If
                     Case 6
                         If txtSize2.Text = "" Or txtSize3.Text = "" Or txtSweight.Text = "" Then
@@ -424,7 +424,7 @@ Partial Public Class GARNOZO_New
                             Exit Sub
                         Else
                             Call CalClick_Fn2()
-                            dsgcal = SLength / (Diameter * Diameter * Depth * 0.001909)
+                            dsgcal = SWeight / (Diameter * Diameter * Depth * 0.001909)
                         End If
                     Case 7
                         If txtSize1.Text = "" Or txtSize2.Text = "" Or txtSize3.Text = "" Or txtSweight.Text = "" Then
@@ -434,7 +434,7 @@ Partial Public Class GARNOZO_New
                             MessageBox.Show("Value should not be 0", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                             Exit Sub
                         Else
-                            dsgcal = SLength / (Depth * Length * Width * 0.002618)
+                            dsgcal = SWeight / (Depth * Length * Width * 0.002618)
                         End If
                     Case 8
                         If txtSize1.Text = "" Or txtSize2.Text = "" Or txtSize3.Text = "" Or txtSweight.Text = "" Then
@@ -444,7 +444,7 @@ Partial Public Class GARNOZO_New
                             MessageBox.Show("Value should not be 0", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                             Exit Sub
                         Else
-                            dsgcal = SLength / (Depth * Length * Width * 0.002655)
+                            dsgcal = SWeight / (Depth * Length * Width * 0.002655)
                         End If
                 End Select
                 dsgcal = Math.Round(dsgcal, 2)

@@ -302,27 +302,25 @@ Partial Public Class GARNOZO_New
     ''' </summary>
     Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
         If cboBn2.Text = "" Then Exit Sub
-        Dim Y As String
+        Dim sqlUpdate As String
         Dim I As Integer
         Select Case Check
             Case 0
-                De = cboBn2.Text
+                DeleteId = cboBn2.Text
                 Try
                     Dim sSql As String
 
                     sSql = "delete from customerusb where stoneid=?"
-                    ' CInt throws on a non-numeric cboBn2 text. The Catch below then shows the
-                    ' message and End closes the application.
-                    da1 = CreateAdapter(sSql, ConnObjr, New Object() {De})
+                    da1 = CreateAdapter(sSql, ConnObjr, New Object() {DeleteId})
                     ds1.Clear()
                     da1.Fill(ds1, "Myquery")
 
                     ' The loop must run in ascending order. Moving 4 to 3 before 5 to 4 means no
                     ' two rows ever share an id during the renumbering.
-                    For I = De To Num - 1
-                        Y = "update customerusb set stoneid=" & I
-                        Y = Y & " where stoneid=" & I + 1
-                        da1 = New OleDbDataAdapter(Y, ConnObjr)
+                    For I = DeleteId To Num - 1
+                        sqlUpdate = "update customerusb set stoneid=" & I
+                        sqlUpdate = sqlUpdate & " where stoneid=" & I + 1
+                        da1 = New OleDbDataAdapter(sqlUpdate, ConnObjr)
                         ds1.Clear()
                         da1.Fill(ds1, "Myquery")
                     Next I
@@ -336,20 +334,20 @@ Partial Public Class GARNOZO_New
                 showReport()
 
             Case 1
-                De = cboBn2.Text
+                DeleteId = cboBn2.Text
                 Try
                     ConnectO()
                     Dim sSql As String
 
                     sSql = "delete from customerusb where stoneid=?"
-                    da1 = CreateAdapter(sSql, ConnObjo, New Object() {De})
+                    da1 = CreateAdapter(sSql, ConnObjo, New Object() {DeleteId})
                     ds1.Clear()
                     da1.Fill(ds1, "Myquery")
 
-                    For I = De To Num - 1
-                        Y = "update customerusb set stoneid=" & I
-                        Y = Y & " where stoneid=" & I + 1
-                        da1 = New OleDbDataAdapter(Y, ConnObjo)
+                    For I = DeleteId To Num - 1
+                        sqlUpdate = "update customerusb set stoneid=" & I
+                        sqlUpdate = sqlUpdate & " where stoneid=" & I + 1
+                        da1 = New OleDbDataAdapter(sqlUpdate, ConnObjo)
                         ds1.Clear()
                         da1.Fill(ds1, "Myquery")
                     Next I

@@ -81,7 +81,7 @@ Partial Public Class GARNOZO_New
     Dim SGAV As String
     '-----------------------------------------------------------------------------------------------------------
     '---Database------
-    Dim De As Integer
+    Dim DeleteId As Integer
     ''' <summary>
     ''' Rows edited through the BindingSource change only the in-memory DataTable. Nothing reaches
     ''' the database until Update is called on the adapter with matching insert, update and delete
