@@ -191,9 +191,8 @@ Partial Public Class GARNOZO1
 
         Try
 
-            ' &H8000 is DBT_DEVICEARRIVAL and 32772 (&H8004) is DBT_DEVICEREMOVECOMPLETE. Both act
-            ' only when the notification names the path saved by FindTheHID.
-            If (m.WParam.ToInt32 = &H8000I) Then
+            ' Both act only when the notification names the path saved by FindTheHID.
+            If (m.WParam.ToInt32 = DBT_DEVICEARRIVAL) Then
                 If (MyDeviceManagement.DeviceNameMatch(m, MyDevicePathName)) Then
 
                     lblConnectusb.Text = "USB Connected."
@@ -209,7 +208,7 @@ Partial Public Class GARNOZO1
                     lblConnectusb.Show()
                 End If
 
-            ElseIf (m.WParam.ToInt32 = 32772) Then
+            ElseIf (m.WParam.ToInt32 = DBT_DEVICEREMOVECOMPLETE) Then
                 If (MyDeviceManagement.DeviceNameMatch(m, MyDevicePathName)) Then
 
                     StopConnect()
