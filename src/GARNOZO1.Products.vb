@@ -63,7 +63,6 @@ Partial Public Class GARNOZO1
     End Sub
 
     Private Sub ProdLink_Click(ByVal Prod As Integer)
-        Dim Prod1 As Boolean = True
         ' Prod is the box number 1 to 10. Process.Start with a string hands it to the Windows
         ' shell, so a web address opens in the default browser.
         System.Diagnostics.Process.Start(ProdLinkAllStatic(Prod))
@@ -115,7 +114,6 @@ Partial Public Class GARNOZO1
     ''' ProdImage2AllStatic need index 10; any other value changes nothing.
     ''' </summary>
     Private Sub ProdImageSet1Change(ByVal Image As Integer)
-        Dim Prod1 As Boolean = True
         Select Case Image
             Case 1
                 pbProd1.Image = ProdImage1AllStatic(Image)
@@ -140,7 +138,6 @@ Partial Public Class GARNOZO1
         End Select
     End Sub
     Private Sub ProdImageSet2Change(ByVal Image As Integer)
-        Dim Prod1 As Boolean = True
         Select Case Image
             Case 1
                 pbProd1.Image = ProdImage2AllStatic(Image)
